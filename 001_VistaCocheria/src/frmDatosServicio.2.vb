@@ -71,7 +71,7 @@ Partial Public Class frmDatosServicio
     ''' Return sends TAB to move to the next control, and SoloNumeros returning 0 means the key is
     ''' rejected.
     ''' </summary>
-    Private Sub txtTextosNumericos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtTextosNumericos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtImporte.KeyPress, txtImpuestos.KeyPress
         Dim iKeyAscii As Short = Asc(e.KeyChar)
         If Chr(iKeyAscii) = "." Then
             e.KeyChar = ","
@@ -91,7 +91,7 @@ Partial Public Class frmDatosServicio
     ''' An empty box becomes "0,00" first, because FormatNumber cannot format an empty string. Any
     ''' value is then rewritten with two decimals, e.g. "12,5" becomes "12,50".
     ''' </summary>
-    Private Sub txtNumericos_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNumericos_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImporte.LostFocus, txtImpuestos.LostFocus
         If CType(sender, System.Windows.Forms.TextBox).Text = "" Then
             CType(sender, System.Windows.Forms.TextBox).Text = "0,00"
         End If
@@ -122,6 +122,7 @@ Partial Public Class frmDatosServicio
                 ' takes the Modificar branch instead of inserting again.
                 If blnNuevo Then
                     oServicio.Guardar()
+                    Me.mCodigo = oServicio.Codigo
                     blnNuevo = False
                 Else
                     oServicio.Modificar()
@@ -147,6 +148,37 @@ Partial Public Class frmDatosServicio
     ''' </summary>
     Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.lblMetalicaTierra.Text = "Con Metalica"
+    End Sub
+
+    ''' <summary>
+    ''' Each click switches the label between "Con Metalica" and "Tierra".
+    ''' </summary>
+    Private Sub lblMetalicaTierra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMetalicaTierra.Click
+        If Me.lblMetalicaTierra.Text = "Con Metalica" Then
+            RadioButton3_CheckedChanged(sender, e)
+        Else
+            RadioButton4_CheckedChanged(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Prints the service as it stands on the form, saved or not.
+    ''' </summary>
+    Private Sub cmdImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImprimir.Click
+        Try
+            MapearServicio().ImprimirServicio()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The chosen funeraria's address goes to the wake address box, where it can still be edited.
+    ''' </summary>
+    Private Sub cmbVelatorio_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbVelatorio.SelectedIndexChanged
+        If Not cmbVelatorio.SelectedIndex = -1 Then
+            Me.txtDomicilioVelatorio.Text = Me.colVelatorios(Me.cmbVelatorio.SelectedIndex).Domicilio
+        End If
     End Sub
 
     ''' <summary>
@@ -254,6 +286,107 @@ Partial Public Class frmDatosServicio
         Next
     End Function
 
+
+    ''' <summary>
+    ''' A code of 0 leaves the combo unselected; any other code selects the index found in the
+    ''' parallel list.
+    ''' </summary>
+    Private Sub SeleccionarCombo(ByVal cmbCombo As ComboBox, ByVal pCodigo As Integer, ByVal intIndice As Integer)
+        If pCodigo = 0 Or cmbCombo.Items.Count = 0 Then
+            cmbCombo.SelectedIndex = -1
+        Else
+            cmbCombo.SelectedIndex = intIndice
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts every field of the service on the controls, the inverse of MapearServicio. Codigo is
+    ''' kept in mCodigo so Guardar updates the same service.
+    ''' </summary>
+    Private Sub MapearControles(ByVal oServicio As clsServicio)
+        With oServicio
+            Me.mCodigo = .Codigo
+            Me.txtNumeroPresupuesto.Text = .NumeroPresupuesto
+            Me.dtpFecha.Value = .Fecha
+            Me.txtHora.Text = .Hora
+            SeleccionarCombo(Me.cmbTomadoPor, .CodTomadoPor, BuscarIndiceColPersona(.CodTomadoPor, Me.colEmpleadosAdmins))
+
+            Me.txtExtintotNombre.Text = .Extinto.Nombres
+            Me.txtExtintoApellido.Text = .Extinto.Apellidos
+            SeleccionarCombo(Me.cmbTiposDoc, .Extinto.TipoDoc, BuscarIndiceColEntidad(.Extinto.TipoDoc, Me.colTiposDoc))
+            Me.txtNumeroDoc.Text = .Extinto.NumeroDoc
+            Me.txtDomicilio.Text = .Extinto.Domicilio
+
+            Me.txtNombreSolicitante1.Text = .Solicitante1.Nombres
+            Me.txtApellidoSolicitante1.Text = .Solicitante1.Apellidos
+            SeleccionarCombo(Me.cmbTipoDoc_1, .Solicitante1.TipoDoc, BuscarIndiceColEntidad(.Solicitante1.TipoDoc, Me.colTiposDoc))
+            Me.txtNumeroDoc_1.Text = .Solicitante1.NumeroDoc
+            Me.txtDomicilioSolicitante1.Text = .Solicitante1.Domicilio
+            Me.txtTelFijoSolicitante1.Text = .Solicitante1.TelefonoFijo
+            SeleccionarCombo(Me.cmbParentescoSolicitante1, .Parentesco1, BuscarIndiceColEntidad(.Parentesco1, Me.colParentescos))
+
+            Me.txtNombreSolicitante2.Text = .Solicitante2.Nombres
+            Me.txtApellidoSolicitante2.Text = .Solicitante2.Apellidos
+            SeleccionarCombo(Me.cmbTipoDoc_2, .Solicitante2.TipoDoc, BuscarIndiceColEntidad(.Solicitante2.TipoDoc, Me.colTiposDoc))
+            Me.txtNumeroDoc_2.Text = .Solicitante2.NumeroDoc
+            Me.txtDomicilioSolicitante2.Text = .Solicitante2.Domicilio
+            Me.txtTelFijoSolicitante2.Text = .Solicitante2.TelefonoFijo
+            SeleccionarCombo(Me.cmbParentescoSolicitante2, .Parentesco2, BuscarIndiceColEntidad(.Parentesco2, Me.colParentescos))
+
+            Me.txtLocalidad.Text = .Localidad
+            Me.dtpFechaNacimiento.Value = .Nacimiento
+            Me.cmbEstadoCivil.Text = .EstadoCivil
+            Me.txtConyuge.Text = .Conyuge
+            Me.txtPadre.Text = .Padre
+            Me.txtMadre.Text = .Madre
+            Me.txtNacionalidad.Text = .Nacionalidad
+            SeleccionarCombo(Me.cmbObraSocial1, .CodObraSocial1, BuscarIndiceColEmpresa(.CodObraSocial1, Me.colObraSociales))
+            SeleccionarCombo(Me.cmbObraSocial2, .CodObraSocial2, BuscarIndiceColEmpresa(.CodObraSocial2, Me.colObraSociales))
+            Me.optMuerteViolenta.Checked = (.Causa = "M")
+            Me.optEnfermedad.Checked = Not Me.optMuerteViolenta.Checked
+            Me.txtCuerpoRetiradoDe.Text = .RetiradoDe
+            ' The combo fills the wake address with the funeraria's; the stored text goes after it.
+            SeleccionarCombo(Me.cmbVelatorio, .CodVelatorio, BuscarIndiceColEmpresa(.CodVelatorio, Me.colVelatorios))
+            Me.txtDomicilioVelatorio.Text = .Velatorio
+            Me.txtSala.Text = .Sala
+            Me.dtpFechaSepelio.Value = .FechaSepelio
+            Me.txtHoraSepelio.Text = .HoraSepelio
+            Me.txtOrdenRetiro.Text = .OrdenRetiro
+            SeleccionarCombo(Me.cmbCementerio, .CodCementerio, BuscarIndiceColEmpresa(.CodCementerio, Me.colCementerios))
+            Me.optPanteon.Checked = (.Sepultura = "P")
+            Me.optTierra.Checked = Not Me.optPanteon.Checked
+
+            Me.optDocumentoFallecidoSi.Checked = .DocumentoFallecido
+            Me.optDocumentoFallecidoNo.Checked = Not .DocumentoFallecido
+            Me.optLibretaCasamientoSi.Checked = .LibretaCasamiento
+            Me.optLibretaCasamientoNo.Checked = Not .LibretaCasamiento
+            Me.optTituloNichoParcelaSi.Checked = .TituloNichoParcela
+            Me.optTituloNichoParcelaNo.Checked = Not .TituloNichoParcela
+            Me.optReciboSocioSi.Checked = .ReciboSocio
+            Me.optReciboSocioNo.Checked = Not .ReciboSocio
+            Me.optReciboSueldoSi.Checked = .ReciboSueldo
+            Me.optReciboSueldoNo.Checked = Not .ReciboSueldo
+            Me.optCarnetOSSi.Checked = .CarnetObraSocial
+            Me.optCarnetOSNo.Checked = Not .CarnetObraSocial
+            Me.optResponsoSi.Checked = .Responso
+            Me.optResponsoNo.Checked = Not .Responso
+            Me.optAvisoDiarioSi.Checked = .AvisoDiario
+            Me.optAvisoDiarioNo.Checked = Not .AvisoDiario
+            Me.txtCoronas.Text = .Coronas
+            SeleccionarCombo(Me.cmbTipoAtaud, .CodTipoAtaud, BuscarIndiceColEntidad(.CodTipoAtaud, Me.colTiposAtaud))
+
+            SeleccionarCombo(Me.cmbFunebre, .CodChoferFunebre, BuscarIndiceColPersona(.CodChoferFunebre, Me.colEmpleadosFunebre))
+            SeleccionarCombo(Me.cmbFurgon, .CodChoferFurgon, BuscarIndiceColPersona(.CodChoferFurgon, Me.colEmpleadosFurgon))
+            SeleccionarCombo(Me.cmbPorta, .CodChoferPorta, BuscarIndiceColPersona(.CodChoferPorta, Me.colEmpleadosPorta))
+            SeleccionarCombo(Me.cmbRemis1, .CodChoferRemis1, BuscarIndiceColPersona(.CodChoferRemis1, Me.colEmpleadosRemis))
+            SeleccionarCombo(Me.cmbRemis2, .CodChoferRemis2, BuscarIndiceColPersona(.CodChoferRemis2, Me.colEmpleadosRemis))
+            SeleccionarCombo(Me.cmbRemis3, .CodChoferRemis3, BuscarIndiceColPersona(.CodChoferRemis3, Me.colEmpleadosRemis))
+            Me.txtObservaciones.Text = .Observaciones
+            Me.txtRetiraDocumentacion.Text = .RetiraDocumentacion
+            Me.txtImporte.Text = FormatNumber(.Importe, 2)
+            Me.txtImpuestos.Text = FormatNumber(.Impuestos, 2)
+        End With
+    End Sub
 
     ''' <summary>
     ''' Builds a new clsServicio from the controls on every call. Combo selections are turned into

@@ -26,6 +26,7 @@ Partial Class frmMain
         Me.mnuServicios = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuServicios_NuevoPresupuesto = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuServicios_Presupuestos = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuServicios_Traslados = New System.Windows.Forms.ToolStripMenuItem
         Me.FacturaciónToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ListadoFacturasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FacturaLibreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -49,7 +50,7 @@ Partial Class frmMain
         '
         'mnuServicios
         '
-        Me.mnuServicios.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuServicios_NuevoPresupuesto, Me.mnuServicios_Presupuestos})
+        Me.mnuServicios.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuServicios_NuevoPresupuesto, Me.mnuServicios_Presupuestos, Me.mnuServicios_Traslados})
         Me.mnuServicios.Name = "mnuServicios"
         Me.mnuServicios.Size = New System.Drawing.Size(61, 20)
         Me.mnuServicios.Text = "Servicios"
@@ -65,6 +66,12 @@ Partial Class frmMain
         Me.mnuServicios_Presupuestos.Name = "mnuServicios_Presupuestos"
         Me.mnuServicios_Presupuestos.Size = New System.Drawing.Size(179, 22)
         Me.mnuServicios_Presupuestos.Text = "Presupuestos"
+        '
+        'mnuServicios_Traslados
+        '
+        Me.mnuServicios_Traslados.Name = "mnuServicios_Traslados"
+        Me.mnuServicios_Traslados.Size = New System.Drawing.Size(179, 22)
+        Me.mnuServicios_Traslados.Text = "Traslados"
         '
         'FacturaciónToolStripMenuItem
         '
@@ -144,6 +151,7 @@ Partial Class frmMain
     Friend WithEvents mnuServicios As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuServicios_NuevoPresupuesto As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuServicios_Presupuestos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuServicios_Traslados As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FacturaciónToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FacturaLibreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConfiguraciónToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

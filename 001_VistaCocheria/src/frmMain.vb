@@ -16,6 +16,12 @@ Public Class frmMain
         f = Nothing
     End Sub
 
+    Private Sub mnuServicios_Traslados_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuServicios_Traslados.Click
+        Dim f As New frmTrasladodatos
+        f.Show(Me)
+        f = Nothing
+    End Sub
+
     Private Sub FacturaLibreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaLibreToolStripMenuItem.Click
         If ValidarContrasena() Then
             Dim f As New frmFacturaDatos()

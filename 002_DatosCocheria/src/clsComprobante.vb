@@ -185,6 +185,61 @@ Partial Public Class clsComprobante
         End With
         Return oComp
     End Function
+
+    ''' <summary>
+    ''' Deja el comprobante vacío, como un Comprobante nuevo, cuando BuscarUno no lo encuentra.
+    ''' </summary>
+    Private Sub Initialize()
+        Tipo = ""
+        Serie = ""
+        Sucursal = 0
+        Numero = 0
+        Anulada = False
+        Eliminada = False
+        Fecha = cFechaVacia()
+        Senior = ""
+        Domicilio = ""
+        Localidad = ""
+        Cuit = ""
+        PorcentajeIVA = ""
+        Contado = False
+        CtaCte = False
+        RemitoNro = ""
+        ResponsableInscripto = False
+        Exento = False
+        ConsumidorFinal = False
+        Monotributo = False
+        NoResponsable = False
+        Detalle1 = ""
+        Detalle2 = ""
+        Detalle3 = ""
+        Detalle4 = ""
+        Detalle5 = ""
+        Detalle6 = ""
+        Detalle7 = ""
+        Detalle8 = ""
+        Detalle9 = ""
+        Detalle10 = ""
+        Detalle11 = ""
+        Detalle12 = ""
+        Detalle13 = ""
+        Importe1 = ""
+        Importe2 = ""
+        Importe3 = ""
+        Importe4 = ""
+        Importe5 = ""
+        Importe6 = ""
+        Importe7 = ""
+        Importe8 = ""
+        Importe9 = ""
+        Importe10 = ""
+        Importe11 = ""
+        Importe12 = ""
+        Importe13 = ""
+        Subtotal = ""
+        Impuestos = ""
+        Total = 0
+    End Sub
 #End Region
 
 #Region "Funciones y Métodos públicos"

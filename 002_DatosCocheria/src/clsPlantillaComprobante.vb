@@ -14,6 +14,12 @@ Public Class clsPlantillaComprobante
     'Descripcion de la plantilla
     Private mComprobante As clsComprobante
     'Objeto Comprobante auxiliar
+
+    Public Sub New()
+        Me.oBase = New clsBaseMySql
+        Me.Inicializar()
+    End Sub
+
     Public Property Codigo() As Integer
         Get
             Return mCodigo
@@ -85,7 +91,7 @@ Public Class clsPlantillaComprobante
         Dim strInsert As String
         ' Tipo is always written as 'PL', while serie, sucursal and numero copy the voucher's
         ' values to link the two rows.
-        strInsert = "insert into plantillascomprobantes(codigo, codObraSocial,descri,tipo,serie,sucursal,numero) VALUES (" & Me.Codigo & "," & Me.CodObraSocial & ",'" & EscaparTexto(Me.Descripcion) & "','PL','" & EscaparTexto(Me.mComprobante.Serie) & "','" & Me.mComprobante.Sucursal & "','" & Me.mComprobante.Numero & "')"
+        strInsert = "insert into plantillascomprobantes(codigo, codObraSocial,descripcion,tipo,serie,sucursal,numero) VALUES (" & Me.Codigo & "," & Me.CodObraSocial & ",'" & EscaparTexto(Me.Descripcion) & "','PL','" & EscaparTexto(Me.mComprobante.Serie) & "','" & Me.mComprobante.Sucursal & "','" & Me.mComprobante.Numero & "')"
         'Guarda el comprobante con los mismos valores
         Me.mComprobante.Guardar()
         'Ejecuta el SQL
