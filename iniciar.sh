@@ -4,7 +4,7 @@
 set -euo pipefail
 raiz=$(cd "$(dirname "$0")" && pwd)
 bash "$raiz/.ci/preparar"
-dotnet build "$raiz/001_VistaCocheria/src/VistaCocheria.vbproj" -c Release -nologo -v q
+dotnet build "$raiz/001_VistaCocheria/src/VistaCocheria.vbproj" -c Release -nologo -v q -clp:ErrorsOnly
 salida="$raiz/001_VistaCocheria/src/bin/Release/net48"
 # El logo del presupuesto impreso: Image.FromFile("c:\logo2.jpg") lo busca, bajo Mono, como un
 # archivo con ese nombre en la carpeta de trabajo.
