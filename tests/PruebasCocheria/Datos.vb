@@ -43,3 +43,31 @@ Friend Module Datos
     End Function
 
 End Module
+
+''' <summary>
+''' Acciones sobre los controles que la prueba no puede pulsar con PerformClick.
+''' </summary>
+Friend Module Controles
+
+    Public Sub Disparar(oControl As Control, strEvento As String, e As EventArgs)
+        GetType(Control).GetMethod("On" & strEvento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Espera hasta 60 segundos a que la cola PDF deje los archivos indicados en ~/PDF.
+    ''' </summary>
+    Public Function EsperarPdfs(intAntes As Integer, intNuevos As Integer) As String()
+        Dim strCarpeta = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim Pdfs = Function() If(IO.Directory.Exists(strCarpeta), IO.Directory.GetFiles(strCarpeta, "*.pdf").OrderBy(Function(a) IO.File.GetLastWriteTime(a)).ToArray(), New String() {})
+        For i = 1 To 120
+            If Pdfs().Length >= intAntes + intNuevos Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Return Pdfs().Skip(intAntes).ToArray()
+    End Function
+
+    Public Function CantidadPdfs() As Integer
+        Return EsperarPdfs(0, 0).Length
+    End Function
+
+End Module

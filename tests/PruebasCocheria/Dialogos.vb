@@ -13,6 +13,7 @@ Friend Class Dialogos
     Private WithEvents tmrRevisar As New Timer With {.Interval = 50}
     Private ReadOnly mAtendidas As New HashSet(Of Form)
     Private blnEnAccion As Boolean
+    Private mError As Exception
     Public ReadOnly Textos As New List(Of String)
     Public Respuesta As DialogResult = DialogResult.Yes
     Public ReadOnly Acciones As New Queue(Of Action(Of Form))
@@ -45,6 +46,9 @@ Friend Class Dialogos
             frmModal.BeginInvoke(Sub()
                                      Try
                                          accion(frmModal)
+                                     Catch ex As Exception
+                                         mError = If(mError, ex)
+                                         frmModal.Close()
                                      Finally
                                          blnEnAccion = False
                                      End Try
@@ -75,9 +79,13 @@ Friend Class Dialogos
                End Sub
     End Function
 
+    ''' <summary>
+    ''' Una acción que falló cerró su ventana; su error vuelve aquí, al terminar la prueba.
+    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         tmrRevisar.Stop()
         tmrRevisar.Dispose()
+        If mError IsNot Nothing Then Throw New Exception("Falló una acción sobre una ventana modal", mError)
     End Sub
 
 End Class
