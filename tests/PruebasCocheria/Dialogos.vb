@@ -43,6 +43,7 @@ Friend Class Dialogos
         If frmModal IsNot Nothing AndAlso Acciones.Count > 0 AndAlso Not blnEnAccion Then
             blnEnAccion = True
             Dim accion = Acciones.Dequeue()
+            mAtendidas.Add(frmModal)
             frmModal.BeginInvoke(Sub()
                                      Try
                                          accion(frmModal)
@@ -80,11 +81,15 @@ Friend Class Dialogos
     End Function
 
     ''' <summary>
-    ''' Una acción que falló cerró su ventana; su error vuelve aquí, al terminar la prueba.
+    ''' Libera las ventanas atendidas, que ShowDialog deja sin liberar. Una acción que falló cerró su
+    ''' ventana; su error vuelve aquí, al terminar la prueba.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         tmrRevisar.Stop()
         tmrRevisar.Dispose()
+        For Each f In mAtendidas
+            f.Dispose()
+        Next
         If mError IsNot Nothing Then Throw New Exception("Falló una acción sobre una ventana modal", mError)
     End Sub
 
