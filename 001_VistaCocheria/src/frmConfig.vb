@@ -52,29 +52,16 @@ Public Class frmConfig
     End Function
 
     ''' <summary>
-    ''' Saves the valor of the setting named in Nombre.
+    ''' Guardar saves the valor of the setting named in Nombre; Agregar adds a new setting, and a
+    ''' name already in use is refused by clsConfig.
     ''' </summary>
-    Private Sub cmdGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGuardar.Click
+    Private Sub cmdGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGuardar.Click, cmdAgregar.Click
         If Validar() Then
             Try
-                MapearConfig().Guardar()
+                MapearConfig().Guardar(sender Is cmdAgregar)
                 Call BuscarConfig()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Guardar Config")
-            End Try
-        End If
-    End Sub
-
-    ''' <summary>
-    ''' Adds a new setting; a name already in use is refused by clsConfig.
-    ''' </summary>
-    Private Sub cmdAgregar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAgregar.Click
-        If Validar() Then
-            Try
-                MapearConfig().Guardar(True)
-                Call BuscarConfig()
-            Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Agregar Config")
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, CType(sender, Button).Text & " Config")
             End Try
         End If
     End Sub

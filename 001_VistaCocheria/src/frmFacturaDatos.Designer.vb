@@ -273,7 +273,7 @@ Partial Class frmFacturaDatos
         'optExento
         '
         Me.optExento.AutoSize = True
-        Me.optExento.Location = New System.Drawing.Point(155, 18)
+        Me.optExento.Location = New System.Drawing.Point(175, 18)
         Me.optExento.Size = New System.Drawing.Size(65, 17)
         Me.optExento.Text = "Exento"
         Me.optExento.UseVisualStyleBackColor = True
@@ -283,7 +283,7 @@ Partial Class frmFacturaDatos
         'optConsumidorFinal
         '
         Me.optConsumidorFinal.AutoSize = True
-        Me.optConsumidorFinal.Location = New System.Drawing.Point(230, 18)
+        Me.optConsumidorFinal.Location = New System.Drawing.Point(255, 18)
         Me.optConsumidorFinal.Size = New System.Drawing.Size(110, 17)
         Me.optConsumidorFinal.Text = "Consumidor Final"
         Me.optConsumidorFinal.UseVisualStyleBackColor = True
@@ -293,7 +293,7 @@ Partial Class frmFacturaDatos
         'optMonotributo
         '
         Me.optMonotributo.AutoSize = True
-        Me.optMonotributo.Location = New System.Drawing.Point(350, 18)
+        Me.optMonotributo.Location = New System.Drawing.Point(385, 18)
         Me.optMonotributo.Size = New System.Drawing.Size(85, 17)
         Me.optMonotributo.Text = "Monotributo"
         Me.optMonotributo.UseVisualStyleBackColor = True
@@ -303,7 +303,7 @@ Partial Class frmFacturaDatos
         'optNoResponsable
         '
         Me.optNoResponsable.AutoSize = True
-        Me.optNoResponsable.Location = New System.Drawing.Point(445, 18)
+        Me.optNoResponsable.Location = New System.Drawing.Point(485, 18)
         Me.optNoResponsable.Size = New System.Drawing.Size(105, 17)
         Me.optNoResponsable.Text = "No Responsable"
         Me.optNoResponsable.UseVisualStyleBackColor = True

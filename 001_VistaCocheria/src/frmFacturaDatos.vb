@@ -39,9 +39,7 @@ Public Class frmFacturaDatos
         oFactura.Serie = "A"
         oFactura.Sucursal = 1
         oFactura.Fecha = Today
-        MapearControles(oFactura)
-        blnNuevo = True
-        SugerirNumero()
+        CopiarFactura(oFactura)
     End Sub
 
     ''' <summary>

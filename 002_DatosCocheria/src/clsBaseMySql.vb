@@ -37,8 +37,17 @@ Public Class clsBaseMySql
     ''' </summary>
     Public Function EjecutarQuery(ByVal strSql As String) As DataSet
 
+        Return EjecutarQuery(strSql, New MySqlConnection(CadenaConexion()))
+
+    End Function
+
+    ''' <summary>
+    ''' Las filas quedan en Tables(0); la conexión recibida se cierra al terminar.
+    ''' </summary>
+    Friend Shared Function EjecutarQuery(ByVal strSql As String, ByVal oConexion As MySqlConnection) As DataSet
+
         Dim dtsDatos As New DataSet
-        Using oConexion As New MySqlConnection(CadenaConexion())
+        Using oConexion
             Using oAdaptador As New MySqlDataAdapter(strSql, oConexion)
                 oAdaptador.Fill(dtsDatos)
             End Using

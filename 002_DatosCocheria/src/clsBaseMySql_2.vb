@@ -29,13 +29,7 @@ Public Class clsBaseMySql_2
     ''' </summary>
     Public Function EjecutarQuery(ByVal strSql As String, ByVal oConexion As MySqlConnection) As DataSet
 
-        Dim dtsDatos As New DataSet
-        Using oConexion
-            Using oAdaptador As New MySqlDataAdapter(strSql, oConexion)
-                oAdaptador.Fill(dtsDatos)
-            End Using
-        End Using
-        Return dtsDatos
+        Return clsBaseMySql.EjecutarQuery(strSql, oConexion)
 
     End Function
 
