@@ -69,8 +69,8 @@ Public Class frmMain
         Dim sPort As String
 
         ' InputBox returns an empty string on Cancel, and that value is still passed on; only the
-        ' host prompt has default text.
-        sHost = InputBox("HOST:", , "Server   = 203.0.113.10;")
+        ' host prompt has default text, the server of the Cocheria connection setting.
+        sHost = InputBox("HOST:", , "Server   = " & New MySql.Data.MySqlClient.MySqlConnectionStringBuilder(DatosCocheria.clsBaseMySql.CadenaConexion()).Server & ";")
         sPort = InputBox("PORT:", )
 
         ' The message appears only if BuscarUno returns; any exception leaves this handler first.

@@ -69,13 +69,14 @@ Friend Class Dialogos
     End Function
 
     ''' <summary>
-    ''' Escribe el texto en el primer TextBox de la ventana (un InputBox) y la acepta.
+    ''' Escribe el texto en el primer TextBox de la ventana (un InputBox), si se indica uno, y la
+    ''' acepta.
     ''' </summary>
-    Public Shared Function Escribir(strTexto As String) As Action(Of Form)
+    Public Shared Function Escribir(Optional strTexto As String = Nothing) As Action(Of Form)
         Return Sub(f)
                    Dim Cajas As Func(Of Control, IEnumerable(Of Control)) = Nothing
                    Cajas = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Cajas(h)))
-                   Cajas(f).OfType(Of TextBox).First().Text = strTexto
+                   If strTexto IsNot Nothing Then Cajas(f).OfType(Of TextBox).First().Text = strTexto
                    f.AcceptButton.PerformClick()
                End Sub
     End Function

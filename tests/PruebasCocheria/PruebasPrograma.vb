@@ -74,10 +74,13 @@ Public Class PruebasPrograma
 
     <Fact>
     Public Sub ConectarCuentaLosRegistrosDelServidorIndicado()
-        Using frm As New frmMain, dlg As New Dialogos(Dialogos.Escribir("Server = 127.0.0.1;"), Dialogos.Escribir(PuertoBase()))
+        Using frm As New frmMain, dlg As New Dialogos(Dialogos.Escribir("Server = 127.0.0.1;"), Dialogos.Escribir(PuertoBase()),
+                                                      Dialogos.Escribir(), Dialogos.Escribir(PuertoBase()))
             frm.Show()
             frm.ConectarToolStripMenuItem.PerformClick()
-            Assert.Equal({"Conectado.  Hay  3 registros"}, dlg.Textos)
+            ' Sin cambiar el servidor que propone, el de la configuración.
+            frm.ConectarToolStripMenuItem.PerformClick()
+            Assert.Equal({"Conectado.  Hay  3 registros", "Conectado.  Hay  3 registros"}, dlg.Textos)
         End Using
     End Sub
 
