@@ -72,16 +72,16 @@ Partial Public Class clsComprobante
     End Property
 
     ''' <summary>
-    ''' Turns a position in centimetres on the form into millimetres for the page, adding the
+    ''' Turns a position in centimetres on the form into points for the page, adding the
     ''' configured correction first, so the correction is in centimetres too. For example, 11.3 with
-    ''' CorreccionX = 0.2 gives (11.3 + 0.2) * 10 = 115 mm. Callers pass 0 for the second argument,
-    ''' which converts to False and selects the Y correction.
+    ''' CorreccionX = 0.2 gives (11.3 + 0.2) * 72 / 2.54 = 326 pt. Callers pass 0 for the second
+    ''' argument, which converts to False and selects the Y correction.
     ''' </summary>
     Public Function Mili(ByVal cm As Single, Optional ByVal x As Boolean = True) As Single
         If x Then
-            Return ((cm + CorreccionX) * 10)
+            Return ((cm + CorreccionX) * 72 / 2.54)
         Else
-            Return ((cm + CorreccionY) * 10)
+            Return ((cm + CorreccionY) * 72 / 2.54)
         End If
     End Function
 
@@ -674,8 +674,8 @@ Partial Public Class clsComprobante
 
 #Region "Métodos locales auxiliares"
     Private Sub ImprimirTexto(ByVal sender As Object, ByVal ePrint As System.Drawing.Printing.PrintPageEventArgs)
-        ' Utilizar como unidad milimétrica.
-        ePrint.Graphics.PageUnit = GraphicsUnit.Millimeter
+        ' Utilizar el punto como unidad.
+        ePrint.Graphics.PageUnit = GraphicsUnit.Point
 
         Dim fuente As New Font("Arial", 10.3, FontStyle.Regular)
         Dim fontDetalle As New Font("Arial", 10, FontStyle.Regular)

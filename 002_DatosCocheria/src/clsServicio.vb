@@ -1138,14 +1138,14 @@ Public Class clsServicio
 
 #Region "Impresión"
     ''' <summary>
-    ''' Converts centimetres to millimetres for pages drawn with PageUnit = Millimeter. For example,
-    ''' 2.5 gives 25.
+    ''' Converts centimetres to points (1/72 inch) for pages drawn with PageUnit = Point. For
+    ''' example, 2.54 gives 72.
     ''' </summary>
     Function Mili(ByVal cm As Single, Optional ByVal x As Boolean = True) As Single
         If x = True Then
-            Mili = cm * 10
+            Mili = cm * 72 / 2.54
         Else
-            Mili = cm * 10
+            Mili = cm * 72 / 2.54
         End If
     End Function
 
@@ -1194,7 +1194,7 @@ Public Class clsServicio
         Dim bFont9_5 As Font
         Dim strTexto As String
         Dim brush1 As Brush = Brushes.Black
-        Dim pen1 As Pen = New Pen(Color.Black, 0.2)
+        Dim pen1 As Pen = New Pen(Color.Black, Mili(0.02))
 
         Dim fY1 As Single
         Dim fX1 As Single
@@ -1228,9 +1228,9 @@ Public Class clsServicio
         'Cargo la imagen desde un archivo
         picLogo.Image = System.Drawing.Image.FromFile("c:\logo2.jpg")
 
-        ' All coordinates from here on are millimetres. Values built with Mili are given in
-        ' centimetres and multiplied by 10.
-        ePrint.Graphics.PageUnit = GraphicsUnit.Millimeter
+        ' All coordinates from here on are points. Values built with Mili are given in
+        ' centimetres and converted to points.
+        ePrint.Graphics.PageUnit = GraphicsUnit.Point
 
         bFont6 = New Font("Arial", 6, FontStyle.Regular)
         bFont7 = New Font("Arial", 7, FontStyle.Regular)
@@ -1273,9 +1273,8 @@ Public Class clsServicio
 
         With ePrint.Graphics
 
-            ' This Point is not passed through Mili, so it is already in millimetres: 37 mm across
-            ' and 6 mm down.
-            .DrawImage(picLogo.Image, New Point(37, 6))
+            ' The logo goes 3.7 cm across and 0.6 cm down.
+            .DrawImage(picLogo.Image, New Point(Mili(3.7), Mili(0.6)))
             'Cabezal
             '***********************************************************
             .DrawLine(pen1, Mili(1.4, True), Mili(2.5, True), Mili(9.1, True), Mili(2.5, True))
@@ -1549,7 +1548,7 @@ Public Class clsServicio
         Dim bFont9_5 As Font
         Dim bFont10 As Font
         Dim brush1 As Brush = Brushes.Black
-        Dim pen1 As Pen = New Pen(Color.Black, 0.2)
+        Dim pen1 As Pen = New Pen(Color.Black, Mili(0.02))
 
         Dim fY1 As Single
         Dim fX1 As Single
@@ -1570,7 +1569,7 @@ Public Class clsServicio
         ' Page 2 uses its own layout: rows start at 3.3 cm and step 0.6 cm, instead of 0.7 cm as
         ' on page 1.
         oDifY1 = 0.4
-        ePrint.Graphics.PageUnit = GraphicsUnit.Millimeter
+        ePrint.Graphics.PageUnit = GraphicsUnit.Point
 
         '******************************
 
@@ -1579,7 +1578,7 @@ Public Class clsServicio
         bFont10 = New Font("Arial", 10, FontStyle.Regular)
 
         brush1 = Brushes.Black
-        pen1 = New Pen(Color.Black, 0.2)
+        pen1 = New Pen(Color.Black, Mili(0.02))
         oDifY1 = 0.4
 
         fX1 = 1.0

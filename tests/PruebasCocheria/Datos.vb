@@ -70,4 +70,20 @@ Friend Module Controles
         Return EsperarPdfs(0, 0).Length
     End Function
 
+    ''' <summary>
+    ''' La x, en puntos, donde empieza el texto en el PDF, leída con pdftotext -bbox; -1 si no está.
+    ''' </summary>
+    Public Function PosicionX(strPdf As String, strTexto As String) As Double
+        Dim oProceso = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & strPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim oPalabras = Text.RegularExpressions.Regex.Matches(oProceso.StandardOutput.ReadToEnd(), "<word xMin=""([\d.]+)""[^>]*>([^<]*)</word>")
+        Dim strBuscadas = strTexto.Split(" "c)
+        For i = 0 To oPalabras.Count - strBuscadas.Length
+            Dim intInicio = i
+            If strBuscadas.Select(Function(p, j) oPalabras(intInicio + j).Groups(2).Value = p).All(Function(b) b) Then
+                Return Double.Parse(oPalabras(i).Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
+            End If
+        Next
+        Return -1
+    End Function
+
 End Module

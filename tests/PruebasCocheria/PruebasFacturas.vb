@@ -173,7 +173,8 @@ Public Class PruebasFacturas
             frm.cmdImprimir.PerformClick()
             Assert.Empty(dlg.Textos)
         End Using
-        Assert.Single(EsperarPdfs(intAntes, 1))
+        ' El Señor(es) va a 3 cm del borde izquierdo.
+        Assert.InRange(PosicionX(Assert.Single(EsperarPdfs(intAntes, 1)), "Cliente Ejemplo"), 3 * 72 / 2.54 - 3, 3 * 72 / 2.54 + 3)
     End Sub
 
 End Class

@@ -153,7 +153,10 @@ Public Class PruebasPresupuestos
             frm.cmdImprimir.PerformClick()
             Assert.Empty(dlg.Textos)
         End Using
-        Assert.Equal(2, EsperarPdfs(intAntes, 2).Length)
+        Dim strPdfs = EsperarPdfs(intAntes, 2)
+        Assert.Equal(2, strPdfs.Length)
+        ' El extinto de la orden va en Mili(2.5): 2,5 cm del borde izquierdo.
+        Assert.InRange(PosicionX(strPdfs(0), "Paz, Jorge"), 2.5 * 72 / 2.54 - 3, 2.5 * 72 / 2.54 + 3)
     End Sub
 
     <Fact>
