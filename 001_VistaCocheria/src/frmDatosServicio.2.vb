@@ -58,7 +58,7 @@ Partial Public Class frmDatosServicio
             Me.txtExtintoApellido.Focus()
             Return False
         End If
-        If Me.cmbObraSocial1.Text = "" Then
+        If Me.cmbObraSocial1.Text = "" Or Me.cmbObraSocial1.SelectedIndex = -1 Then
             MsgBox("Debe indicar Obra Social.", MsgBoxStyle.Information)
             Me.cmbObraSocial1.Focus()
             Return False
@@ -89,13 +89,16 @@ Partial Public Class frmDatosServicio
     End Sub
     ''' <summary>
     ''' An empty box becomes "0,00" first, because FormatNumber cannot format an empty string. Any
-    ''' value is then rewritten with two decimals, e.g. "12,5" becomes "12,50".
+    ''' numeric value is then rewritten with two decimals, e.g. "12,5" becomes "12,50"; pasted text
+    ''' that is not a number stays as typed, and Guardar reports it.
     ''' </summary>
     Private Sub txtNumericos_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImporte.LostFocus, txtImpuestos.LostFocus
         If CType(sender, System.Windows.Forms.TextBox).Text = "" Then
             CType(sender, System.Windows.Forms.TextBox).Text = "0,00"
         End If
-        CType(sender, System.Windows.Forms.TextBox).Text = FormatNumber(CType(sender, System.Windows.Forms.TextBox).Text, 2)
+        If IsNumeric(CType(sender, System.Windows.Forms.TextBox).Text) Then
+            CType(sender, System.Windows.Forms.TextBox).Text = FormatNumber(CType(sender, System.Windows.Forms.TextBox).Text, 2)
+        End If
     End Sub
 
     ''' <summary>
@@ -261,8 +264,7 @@ Partial Public Class frmDatosServicio
     End Sub
 
     ''' <summary>
-    ''' When no element has the code, the loop ends without Return and the function yields 0, the
-    ''' Integer default, which is also the index of the first element.
+    ''' When no element has the code the functions return -1, so the combo shows no item.
     ''' </summary>
     Private Function BuscarIndiceColPersona(ByVal pCodigo As Integer, ByVal colColeccion As List(Of clsPersona)) As Integer
         For i As Integer = 0 To colColeccion.Count - 1
@@ -270,6 +272,7 @@ Partial Public Class frmDatosServicio
                 Return i
             End If
         Next
+        Return -1
     End Function
     Private Function BuscarIndiceColEmpresa(ByVal pCodigo As Integer, ByVal colColeccion As List(Of clsEmpresa)) As Integer
         For i As Integer = 0 To colColeccion.Count - 1
@@ -277,6 +280,7 @@ Partial Public Class frmDatosServicio
                 Return i
             End If
         Next
+        Return -1
     End Function
     Private Function BuscarIndiceColEntidad(ByVal pCodigo As Integer, ByVal colColeccion As List(Of clsEntidad)) As Integer
         For i As Integer = 0 To colColeccion.Count - 1
@@ -284,6 +288,7 @@ Partial Public Class frmDatosServicio
                 Return i
             End If
         Next
+        Return -1
     End Function
 
 
@@ -449,8 +454,7 @@ Partial Public Class frmDatosServicio
             .Madre = Me.txtMadre.Text
             .Nacionalidad = Me.txtNacionalidad.Text
             ' Unlike the optional combos there is no -1 check here; it relies on Obra Social 1
-            ' being the field Validar requires. Validar only checks the text, so typed text that
-            ' matches no list item leaves SelectedIndex at -1.
+            ' being the field Validar requires, with an item of the list chosen.
             .CodObraSocial1 = Me.colObraSociales(Me.cmbObraSocial1.SelectedIndex).Codigo
             If Not cmbObraSocial2.SelectedIndex = -1 Then
                 .CodObraSocial2 = Me.colObraSociales(Me.cmbObraSocial2.SelectedIndex).Codigo

@@ -204,6 +204,7 @@ Public Class frmFacturas
                 Frm = New frmFacturaDatos
                 Frm.CargarFactura(Factura)
                 Frm.ShowDialog(Me)
+                Frm.Dispose()
                 Frm = Nothing
             End If
         Catch ex As Exception
@@ -228,6 +229,7 @@ Public Class frmFacturas
                 Frm = New frmFacturaDatos
                 Frm.CopiarFactura(Factura)
                 Frm.ShowDialog(Me)
+                Frm.Dispose()
                 Frm = Nothing
                 ' ShowDialog blocks until the data form closes, so the refresh runs after any save
                 ' there. It also runs when the form was closed without saving.
@@ -248,6 +250,7 @@ Public Class frmFacturas
             Frm = New frmFacturaDatos
             Frm.NuevaFactura()
             Frm.ShowDialog(Me)
+            Frm.Dispose()
             BuscarFacturas()
             Frm = Nothing
         Catch ex As Exception
@@ -276,6 +279,7 @@ Public Class frmFacturas
                 Frm = New frmFacturaDatos
                 Frm.ModificarFactura(Factura)
                 Frm.ShowDialog(Me)
+                Frm.Dispose()
                 Frm = Nothing
                 BuscarFacturas()
             End If

@@ -51,9 +51,10 @@ Public Class frmMain
     ''' callers open nothing unless it reports True.
     ''' </summary>
     Private Function ValidarContrasena() As Boolean
-        Dim f As New frmContrasenia
-        f.ShowDialog(Me)
-        Return f.OK
+        Using f As New frmContrasenia
+            f.ShowDialog(Me)
+            Return f.OK
+        End Using
     End Function
 
     Private Sub CortarTextoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CortarTextoToolStripMenuItem.Click

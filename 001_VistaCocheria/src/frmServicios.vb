@@ -64,8 +64,7 @@ Public Class frmServicios
     End Function
 
     ''' <summary>
-    ''' Returns the first index whose Codigo equals pCodigo. With no match the loop ends without a
-    ''' Return, so the Integer default 0 comes back.
+    ''' Returns the first index whose Codigo equals pCodigo, or -1 with no match.
     ''' </summary>
     Private Function BuscarIndiceColEmpresa(ByVal pCodigo As Integer, ByVal colColeccion As List(Of clsEmpresa)) As Integer
 
@@ -76,6 +75,7 @@ Public Class frmServicios
                 Return I
             End If
         Next
+        Return -1
 
     End Function
 
@@ -110,6 +110,7 @@ Public Class frmServicios
             Dim frmServicio As New frmDatosServicio
             frmServicio.NuevaServicio()
             frmServicio.ShowDialog(Me)
+            frmServicio.Dispose()
             frmServicio = Nothing
             Call BuscarServicio()
 
@@ -150,6 +151,7 @@ Public Class frmServicios
             Dim strNombreObraSocial2 As String = ""
             Dim strNombreCementerio As String = ""
             Dim intCodigoObraSocial As Integer = 0
+            Dim intIndice As Integer
 
             If optEliminadosNo.Checked Then
                 intEliminados = 0
@@ -202,15 +204,17 @@ Public Class frmServicios
                 For Each objServicioBuscar In colServicios
                     With objServicioBuscar
 
-                        ' A code with no match takes the name at index 0; an empty list throws and
-                        ' ends up in the Catch below.
-                        strNombreObraSocial1 = colObraSociales(BuscarIndiceColEmpresa(.CodObraSocial1, colObraSociales)).RazonSocial
-                        strNombreCementerio = colCementerios(BuscarIndiceColEmpresa(.CodCementerio, colCementerios)).RazonSocial
+                        ' A code with no match, such as 0 for none, leaves its cell blank.
+                        intIndice = BuscarIndiceColEmpresa(.CodObraSocial1, colObraSociales)
+                        strNombreObraSocial1 = If(intIndice = -1, "", colObraSociales(intIndice).RazonSocial)
+                        intIndice = BuscarIndiceColEmpresa(.CodCementerio, colCementerios)
+                        strNombreCementerio = If(intIndice = -1, "", colCementerios(intIndice).RazonSocial)
 
                         ' 0 means there is no second insurer, so the lookup is skipped and the
                         ' cell stays blank.
                         If .CodObraSocial2 <> 0 Then
-                            strNombreObraSocial2 = colObraSociales(BuscarIndiceColEmpresa(.CodObraSocial2, colObraSociales)).RazonSocial
+                            intIndice = BuscarIndiceColEmpresa(.CodObraSocial2, colObraSociales)
+                            strNombreObraSocial2 = If(intIndice = -1, "", colObraSociales(intIndice).RazonSocial)
                         Else
                             strNombreObraSocial2 = ""
                         End If
@@ -263,6 +267,7 @@ Public Class frmServicios
                     frmServicio = New frmDatosServicio()
                     frmServicio.ModificarServicio(objServicio)
                     frmServicio.ShowDialog(Me)
+                    frmServicio.Dispose()
 
                     frmServicio = Nothing
 
@@ -341,6 +346,7 @@ Public Class frmServicios
         frmClave.ShowDialog(Me)
 
         blnValido = frmClave.OK
+        frmClave.Dispose()
 
         Return blnValido
     End Function

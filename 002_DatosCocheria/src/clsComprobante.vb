@@ -767,6 +767,8 @@ Partial Public Class clsComprobante
             ' The invoice always fits on one page. More than 13 lines cannot be printed.
             ePrint.HasMorePages = False
         End With
+        fuente.Dispose()
+        fontDetalle.Dispose()
     End Sub
 #End Region
 

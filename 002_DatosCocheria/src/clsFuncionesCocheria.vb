@@ -3,9 +3,13 @@ Imports System.Drawing.Printing.PrinterSettings
 
 Public Class clsFuncionesCocheria
 
+    ''' <summary>
+    ''' The "ContraseniaAdmin" entry of appSettings in the .config of the program that loads this
+    ''' library, so each installation sets its own.
+    ''' </summary>
     Public Shared Function CONTRASENA_ADMIN() As String
 
-        Return "CAMBIAR_CONTRASENA"
+        Return System.Configuration.ConfigurationManager.AppSettings("ContraseniaAdmin")
 
     End Function
 
@@ -172,7 +176,7 @@ Public Class clsFuncionesCocheria
 
         arrResultado = Split(strTexto, " ")
         For Each vstrPalabra In arrResultado
-            If Len(vstrLinea & vstrPalabra) > intLimiteCaracteres Then
+            If Len(Trim(vstrLinea & " " & vstrPalabra)) > intLimiteCaracteres Then
                 'Si la línea supera el límite actual, se envía a la salida.
                 'Si está vacía la salida la carga en esta primer pasada:
                 If vstrSalida = "" Then
@@ -192,12 +196,11 @@ Public Class clsFuncionesCocheria
                 End If
             End If
         Next
-        ' Once any line has been flushed, this length always exceeds the limit, so the last line
-        ' starts on a new line. The space join happens only when no line was flushed.
-        If Len(vstrSalida & " " & vstrLinea) > intLimiteCaracteres Then
-            vstrSalida = vstrSalida & vbCrLf & vstrLinea
+        ' The last line starts on a new line, unless it is the only one.
+        If vstrSalida = "" Then
+            vstrSalida = vstrLinea
         Else
-            vstrSalida = vstrSalida & " " & vstrLinea
+            vstrSalida = vstrSalida & vbCrLf & vstrLinea
         End If
         ArmarColumna = vstrSalida
 

@@ -439,7 +439,6 @@ Public Class clsPersona
     Public Sub Guardar()
         Dim oComando As MySql.Data.MySqlClient.MySqlCommand
         Dim strInsert As String
-        Dim dsAUXCodigo As DataSet
         ' codigo is not among the inserted columns. The row is always stored with cFechaVacia as
         ' its removal date, whatever FechaBajaLogica holds, so a new person is active right away.
         strInsert = "insert into PERSONAS(identi,codigoServicio,tipodoc,numerodoc,nombres,apellidos,domicilio,telefonoFijo,telefonoParticular,codFuneraria,esAdministrativo, EsChoferFurgon, EsChoferFunebre, EsChoferPorta, EsChoferRemis,FechaBajaLogica) VALUES (@IDENTI,@CODIGOSERVICIO,@TIPODOC,@NUMERODOC,@NOMBRES,@APELLIDOS,@DOMICILIO,@TELEFONOFIJO,@TELEFONOPARTICULAR,@CODFUNERARIA,@ESADMINISTRATIVO,@ESCHOFERFURGON, @ESCHOFERFUNEBRE, @ESCHOFERPORTA, @ESCHOFERREMIS,'" & Format(cFechaVacia, strFormatoFechaMySql) & "')"
@@ -447,7 +446,7 @@ Public Class clsPersona
         oComando = New MySql.Data.MySqlClient.MySqlCommand(strInsert, oBase.Conectar)
 
         oComando.Parameters.Add("@IDENTI", MySql.Data.MySqlClient.MySqlDbType.VarChar)
-        oComando.Parameters.Add("@CODIGOSERVICIO", MySql.Data.MySqlClient.MySqlDbType.Int16)
+        oComando.Parameters.Add("@CODIGOSERVICIO", MySql.Data.MySqlClient.MySqlDbType.Int32)
         oComando.Parameters.Add("@TIPODOC", MySql.Data.MySqlClient.MySqlDbType.Int16)
         oComando.Parameters.Add("@NUMERODOC", MySql.Data.MySqlClient.MySqlDbType.VarChar)
         oComando.Parameters.Add("@NOMBRES", MySql.Data.MySqlClient.MySqlDbType.VarChar)
@@ -484,10 +483,8 @@ Public Class clsPersona
         oComando.Parameters.Item("@ESCHOFERREMIS").Value = IIf(EsChoferRemis = True, "1", "0")
 
         oComando.ExecuteNonQuery()
-        ' The new Codigo is read back as the highest codigo in the whole table, across all Identi
-        ' values, not only this one.
-        dsAUXCodigo = oBase.EjecutarQuery("select max(codigo) from personas")
-        Me.Codigo = CInt(dsAUXCodigo.Tables(0).Rows(0).Item(0))
+        ' The new Codigo is the one this insert was given, whatever other clients insert meanwhile.
+        Me.Codigo = CInt(oComando.LastInsertedId)
     End Sub
 
     Public Sub Modificar()
@@ -505,7 +502,7 @@ Public Class clsPersona
         ' whatever FechaBajaLogica holds.
         strUpdate = "update personas set codigoServicio=@CODIGOSERVICIO,tipodoc=@TIPODOC,numeroDoc=@NUMERODOC,nombres=@NOMBRES,apellidos=@APELLIDOS,domicilio=@DOMICILIO,telefonoFijo=@TELEFONOFIJO,telefonoParticular=@TELEFONOPARTICULAR,codFuneraria=@CODFUNERARIA,esAdministrativo=@ESADMINISTRATIVO, EsChoferFurgon=@ESCHOFERFURGON,EsChoferFunebre=@ESCHOFERFUNEBRE, EsChoferPorta=@ESCHOFERPORTA, EsChoferRemis=@ESCHOFERREMIS  where identi=@IDENTI and codigo=@CODIGO"
         oComando = New MySql.Data.MySqlClient.MySqlCommand(strUpdate, oBase.Conectar)
-        oComando.Parameters.Add("@CODIGOSERVICIO", MySql.Data.MySqlClient.MySqlDbType.Int16)
+        oComando.Parameters.Add("@CODIGOSERVICIO", MySql.Data.MySqlClient.MySqlDbType.Int32)
         oComando.Parameters.Add("@TIPODOC", MySql.Data.MySqlClient.MySqlDbType.Int16)
         oComando.Parameters.Add("@NUMERODOC", MySql.Data.MySqlClient.MySqlDbType.VarChar)
         oComando.Parameters.Add("@NOMBRES", MySql.Data.MySqlClient.MySqlDbType.VarChar)
@@ -523,7 +520,7 @@ Public Class clsPersona
 
 
         oComando.Parameters.Add("@IDENTI", MySql.Data.MySqlClient.MySqlDbType.VarChar)
-        oComando.Parameters.Add("@CODIGO", MySql.Data.MySqlClient.MySqlDbType.Int16)
+        oComando.Parameters.Add("@CODIGO", MySql.Data.MySqlClient.MySqlDbType.Int32)
 
         oComando.Parameters.Item("@CODIGOSERVICIO").Value = CodigoServicio
         oComando.Parameters.Item("@TIPODOC").Value = TipoDoc
@@ -563,7 +560,7 @@ Public Class clsPersona
         strUpdate = "update personas set fechaBajaLogica='" & Format(FechaBajaLogica, strFormatoFechaMySql) & "' where identi=@IDENTI and codigo=@CODIGO"
         oComando = New MySql.Data.MySqlClient.MySqlCommand(strUpdate, oBase.Conectar)
         oComando.Parameters.Add("@IDENTI", MySql.Data.MySqlClient.MySqlDbType.VarChar)
-        oComando.Parameters.Add("@CODIGO", MySql.Data.MySqlClient.MySqlDbType.Int16)
+        oComando.Parameters.Add("@CODIGO", MySql.Data.MySqlClient.MySqlDbType.Int32)
 
         oComando.Parameters.Item("@IDENTI").Value = Identi
         oComando.Parameters.Item("@CODIGO").Value = Codigo

@@ -874,7 +874,6 @@ Public Class clsServicio
 
         Dim comm As MySqlCommand
         Dim strSQL As String
-        Dim dsResult As DataSet
         Dim ex As Exception
         Try
             Me.Extinto.CodigoServicio = Me.Codigo
@@ -892,11 +891,11 @@ Public Class clsServicio
             ' The parameter collection has to match the placeholders in strSQL by name. A
             ' placeholder with no parameter, or one never given a value, makes the command fail.
             comm = New MySqlCommand(strSQL, oBase.Conectar)
-            comm.Parameters.Add("@NUMEROPRESUPUESTO", MySqlDbType.Int16)
+            comm.Parameters.Add("@NUMEROPRESUPUESTO", MySqlDbType.Int32)
             comm.Parameters.Add("@HORA", MySqlDbType.VarChar)
             comm.Parameters.Add("@FECHA", MySqlDbType.VarChar)
             comm.Parameters.Add("@CODTOMADOPOR", MySqlDbType.Int16)
-            comm.Parameters.Add("@CODPERSONAEXTINTO", MySqlDbType.Int16)
+            comm.Parameters.Add("@CODPERSONAEXTINTO", MySqlDbType.Int32)
             comm.Parameters.Add("@LOCALIDAD", MySqlDbType.VarChar)
             comm.Parameters.Add("@ESTADOCIVIL", MySqlDbType.VarChar)
             comm.Parameters.Add("@CONYUGE", MySqlDbType.VarChar)
@@ -914,8 +913,8 @@ Public Class clsServicio
             comm.Parameters.Add("@ORDENRETIRO", MySqlDbType.VarChar)
             comm.Parameters.Add("@CODCEMENTERIO", MySqlDbType.Int16)
             comm.Parameters.Add("@SEPULTURA", MySqlDbType.VarChar)
-            comm.Parameters.Add("@CODPERSONASOLICITANTE1", MySqlDbType.Int16)
-            comm.Parameters.Add("@CODPERSONASOLICITANTE2", MySqlDbType.Int16)
+            comm.Parameters.Add("@CODPERSONASOLICITANTE1", MySqlDbType.Int32)
+            comm.Parameters.Add("@CODPERSONASOLICITANTE2", MySqlDbType.Int32)
             comm.Parameters.Add("@PARENTESCO1", MySqlDbType.Int16)
             comm.Parameters.Add("@PARENTESCO2", MySqlDbType.Int16)
             comm.Parameters.Add("@DOCUMENTOFALLECIDO", MySqlDbType.Int16)
@@ -991,9 +990,13 @@ Public Class clsServicio
             ' A failure here comes after the child records were saved, so those stay written even
             ' though the service row is not inserted.
             comm.ExecuteNonQuery()
-            ' After the insert, Codigo is set to the highest codigo in servicios.
-            dsResult = oBase.EjecutarQuery("select max(codigo) from servicios")
-            Me.Codigo = dsResult.Tables(0).Rows(0)(0)
+            ' After the insert, Codigo is the one this insert was given.
+            Me.Codigo = CInt(comm.LastInsertedId)
+            ' The persons were saved before the service had its code, so they are linked to it now.
+            For Each oPersona As clsPersona In New clsPersona() {Me.Extinto, Me.Solicitante1, Me.Solicitante2}
+                oPersona.CodigoServicio = Me.Codigo
+                oPersona.Modificar()
+            Next
         Catch ex
 
             Throw ex
@@ -1001,7 +1004,6 @@ Public Class clsServicio
 
         oServicioAGrabar = Nothing
         comm = Nothing
-        oBase = Nothing
     End Sub
 
     ''' <summary>
@@ -1024,6 +1026,10 @@ Public Class clsServicio
                 mExtinto.Codigo = oServicioAModificar.Extinto.Codigo
                 mSolicitante1.Codigo = oServicioAModificar.Solicitante1.Codigo
                 mSolicitante2.Codigo = oServicioAModificar.Solicitante2.Codigo
+                ' They stay linked to this service, whatever CodigoServicio the in-memory ones hold.
+                mExtinto.CodigoServicio = Me.Codigo
+                mSolicitante1.CodigoServicio = Me.Codigo
+                mSolicitante2.CodigoServicio = Me.Codigo
 
                 ' Child records are updated before the service row. If one of these calls throws,
                 ' the service row is not updated, but the children already written stay changed.
@@ -1034,7 +1040,7 @@ Public Class clsServicio
                 strSQL = "update servicios set numeroPresupuesto=@NUMEROPRESUPUESTO,fecha = '" & Format(Fecha, strFormatoFechaMySql()) & "',hora=@HORA, nacimiento = '" & Format(Nacimiento, strFormatoFechaMySql()) & "' ,fechasepelio = '" & Format(FechaSepelio, strFormatoFechaMySql()) & "' ,CodTomadoPor=@CODTOMADOPOR,Localidad=@LOCALIDAD,Conyuge=@CONYUGE,Padre=@PADRE,Madre=@MADRE,Nacionalidad=@NACIONALIDAD,CodObraSocial1=@CODOBRASOCIAL1,CodObraSocial2=@CODOBRASOCIAL2,Causa=@CAUSA,RetiradoDe=@RETIRADODE,CodVelatorio=@CODVELATORIO,EstadoCivil=@ESTADOCIVIL,Velatorio=@VELATORIO,Sala=@SALA,HoraSepelio=@HORASEPELIO,OrdenRetiro=@ORDENRETIRO,CodCementerio=@CODCEMENTERIO,Sepultura=@SEPULTURA,Parentesco1=@PARENTESCO1,Parentesco2=@PARENTESCO2, DocumentoFallecido=@DOCUMENTOFALLECIDO,LibretaCasamiento=@LIBRETACASAMIENTO,TituloNichoParcela=@TITULONICHOPARCELA,ReciboSocio=@RECIBOSOCIO,ReciboSueldo=@RECIBOSUELDO,CarnetObraSocial=@CARNETOBRASOCIAL,Responso=@RESPONSO,AvisoDiario=@AVISODIARIO,Coronas=@CORONAS,CodTipoAtaud=@CODTIPOATAUD,CodChoferFurgon=@CODCHOFERFURGON,CodChoferFunebre=@CODCHOFERFUNEBRE,CodChoferPorta=@CODCHOFERPORTA,CodChoferRemis1=@CODCHOFERREMIS1,CodChoferRemis2=@CODCHOFERREMIS2,CodChoferRemis3=@CODCHOFERREMIS3,Observaciones=@OBSERVACIONES,RetiraDocumentacion=@RETIRADOCUMENTACION,Importe=" & CorregirNumeroDecimal(Me.Importe) & ",Impuestos=" & CorregirNumeroDecimal(Me.Impuestos) & ",ConformidadEmitida=@CONFORMIDADEMITIDA,Pagado=@PAGADO,Facturado=@FACTURADO  where codigo = @CODIGO"
                 comm = New MySqlCommand(strSQL, oBase.Conectar)
 
-                comm.Parameters.Add("@NUMEROPRESUPUESTO", MySqlDbType.Int16)
+                comm.Parameters.Add("@NUMEROPRESUPUESTO", MySqlDbType.Int32)
                 comm.Parameters.Add("@HORA", MySqlDbType.VarChar)
                 comm.Parameters.Add("@CODTOMADOPOR", MySqlDbType.Int16)
                 comm.Parameters.Add("@LOCALIDAD", MySqlDbType.VarChar)
@@ -1077,7 +1083,7 @@ Public Class clsServicio
                 comm.Parameters.Add("@CONFORMIDADEMITIDA", MySqlDbType.Int16)
                 comm.Parameters.Add("@PAGADO", MySqlDbType.Int16)
                 comm.Parameters.Add("@FACTURADO", MySqlDbType.Int16)
-                comm.Parameters.Add("@CODIGO", MySqlDbType.Int16)
+                comm.Parameters.Add("@CODIGO", MySqlDbType.Int32)
 
                 comm.Parameters("@NUMEROPRESUPUESTO").Value = Me.NumeroPresupuesto
                 comm.Parameters("@HORA").Value = Me.Hora
@@ -1541,6 +1547,10 @@ Public Class clsServicio
             ' Each document prints exactly one page.
             ePrint.HasMorePages = False
         End With
+        ' The page is drawn: the logo file and the drawing objects are released.
+        For Each oRecurso As IDisposable In New IDisposable() {picLogo.Image, picLogo, bFont6, bFont7, bFont8, bFont9, bFont9_5, bFont10, pen1}
+            oRecurso.Dispose()
+        Next
     End Sub
 
     Private Sub ImprimeServicioHoja2(ByVal sender As Object, ByVal ePrint As PrintPageEventArgs)
@@ -1782,6 +1792,9 @@ Public Class clsServicio
             ' Both pages end here; no further pages are requested.
             ePrint.HasMorePages = False
         End With
+        For Each oRecurso As IDisposable In New IDisposable() {bFont8, bFont9_5, bFont10, pen1}
+            oRecurso.Dispose()
+        Next
     End Sub
 #End Region
 

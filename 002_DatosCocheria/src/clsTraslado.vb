@@ -5,18 +5,18 @@ Public Class clsTraslado
 
 #Region " PART. DECLARACION "
 
-    Private mCantidadKm As Integer
+    Private mCantidadKm As Decimal
     Private mImporteKm As Decimal
 
 #End Region
 
 #Region " PART. PROPIEDADES "
 
-    Public Property CantidadKm() As Integer
+    Public Property CantidadKm() As Decimal
         Get
             Return mCantidadKm
         End Get
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As Decimal)
             mCantidadKm = Value
         End Set
     End Property

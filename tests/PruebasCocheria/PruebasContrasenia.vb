@@ -11,7 +11,8 @@ Public Class PruebasContrasenia
             Assert.False(frm.OK)
             Assert.Equal(2, dlg.Textos.Count)
             Assert.All(dlg.Textos, Sub(t) Assert.Equal("La contraseña ingresada no es correcta.", t))
-            frm.txtContrasenia.Text = clsFuncionesCocheria.CONTRASENA_ADMIN()
+            ' La de esta instalación, en appSettings de App.config.
+            frm.txtContrasenia.Text = Configuration.ConfigurationManager.AppSettings("ContraseniaAdmin")
             frm.cmdAceptar.PerformClick()
             Assert.True(frm.OK)
         End Using

@@ -73,6 +73,7 @@ Public Class PruebasPresupuestos
             Assert.Single(lst)
             Assert.Equal("Segunda", lst(0).Localidad)
             Assert.Equal("Carlos", lst(0).Extinto.Nombres)
+            Assert.Equal(lst(0).Codigo, lst(0).Extinto.CodigoServicio)
             Assert.Equal(2, lst(0).CodObraSocial1)
         End Using
     End Sub
@@ -81,6 +82,9 @@ Public Class PruebasPresupuestos
     Public Sub BuscarListaPorNumeroObraSocialYFecha()
         Dim oHoy = GuardarServicio("Lista")
         Dim oViejo = GuardarServicio("Anterior", Today.AddDays(-40), 2)
+        Dim oSinCementerio = Leer(oHoy.Codigo)
+        oSinCementerio.CodCementerio = 0
+        oSinCementerio.Modificar()
         Using dlg As New Dialogos(), frm As New frmServicios
             frm.Show()
             frm.txtNumeroDesde.Text = oHoy.NumeroPresupuesto
@@ -89,6 +93,7 @@ Public Class PruebasPresupuestos
             frm.chkFechaPrespuestoDesde.Checked = False
             frm.cmdBuscar.PerformClick()
             Assert.Equal({oHoy.NumeroPresupuesto & " Lista, Fernández", oViejo.NumeroPresupuesto & " Anterior, Fernández"}, Filas())
+            Assert.Equal("", frm.lstServicios.Items(0).SubItems(4).Text)
             frm.chkFechaPrespuestoDesde.Checked = True
             frm.cmdBuscar.PerformClick()
             Assert.Equal({oHoy.NumeroPresupuesto & " Lista, Fernández"}, Filas())
@@ -181,6 +186,9 @@ Public Class PruebasPresupuestos
             frm.txtImporte.Text = "1234,5"
             Disparar(frm.txtImporte, "LostFocus", EventArgs.Empty)
             Assert.Equal("1.234,50", frm.txtImporte.Text)
+            frm.txtImporte.Text = "mil pes"
+            Disparar(frm.txtImporte, "LostFocus", EventArgs.Empty)
+            Assert.Equal("mil pes", frm.txtImporte.Text)
 
             dlg.Respuesta = DialogResult.No
             frm.Button10.PerformClick()

@@ -64,10 +64,12 @@ Public Class PruebasPrograma
             frm.Show()
             frm.mnuServicios_Traslados.PerformClick()
             Dim frmTraslado = Abierto(Of frmTrasladodatos)()
-            frmTraslado.txtcantidadkm.Text = "12"
+            frmTraslado.txtcantidadkm.Text = "12,5"
             frmTraslado.txtimportekm.Text = "2,5"
             frmTraslado.cmdCalcular.PerformClick()
-            Assert.Equal({"30,0"}, dlg.Textos)
+            frmTraslado.txtcantidadkm.Text = ""
+            frmTraslado.cmdCalcular.PerformClick()
+            Assert.Equal({"31,25", "Debe ingresar Cantidad de Km. e Importe por Km."}, dlg.Textos)
             frmTraslado.Close()
         End Using
     End Sub

@@ -9,6 +9,8 @@ Public Class PruebasServicios
         Assert.Equal("Pedro", oLeido.Extinto.Nombres)
         Assert.Equal("Rosa", oLeido.Solicitante1.Nombres)
         Assert.Equal("Raúl", oLeido.Solicitante2.Nombres)
+        Assert.Equal(oGuardado.Codigo, oLeido.Extinto.CodigoServicio)
+        Assert.Equal(oGuardado.Codigo, oLeido.Solicitante2.CodigoServicio)
         Assert.Equal(1500.5, oLeido.Importe)
         Assert.True(oLeido.DocumentoFallecido)
         Assert.False(oLeido.Responso)
@@ -59,6 +61,12 @@ Public Class PruebasServicios
         Assert.Equal("Sosa", oLeido.Extinto.Apellidos)
         Assert.Equal(210.25, oLeido.Impuestos)
         Assert.Equal(oGuardado.Extinto.Codigo, oLeido.Extinto.Codigo)
+
+        ' La misma instancia que lo guardó sigue sirviendo para modificarlo.
+        oGuardado.Localidad = "Otra Localidad"
+        oGuardado.Modificar()
+        oLeido.BuscarUno(oGuardado.Codigo)
+        Assert.Equal("Otra Localidad", oLeido.Localidad)
 
         Dim oInexistente As New clsServicio With {.Codigo = -1}
         Dim ex = Assert.Throws(Of Exception)(Sub() oInexistente.Modificar())
