@@ -1588,6 +1588,7 @@ Public Class clsServicio
         bFont10 = New Font("Arial", 10, FontStyle.Regular)
 
         brush1 = Brushes.Black
+        pen1.Dispose()
         pen1 = New Pen(Color.Black, Mili(0.02))
         oDifY1 = 0.4
 
