@@ -82,8 +82,8 @@ Friend Class Dialogos
     End Function
 
     ''' <summary>
-    ''' Libera las ventanas atendidas, que ShowDialog deja sin liberar. Una acción que falló cerró su
-    ''' ventana; su error vuelve aquí, al terminar la prueba.
+    ''' Libera las ventanas atendidas que el programa no libera tras ShowDialog. Una acción que
+    ''' falló cerró su ventana; su error vuelve aquí, al terminar la prueba.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         tmrRevisar.Stop()
