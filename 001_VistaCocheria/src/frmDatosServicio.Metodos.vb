@@ -404,7 +404,7 @@ Partial Public Class frmDatosServicio
             .Codigo = Me.mCodigo
             ' Validar only ensures the text is not empty; CInt still throws on non-numeric input.
             .NumeroPresupuesto = CInt(Me.txtNumeroPresupuesto.Text)
-            .Fecha = CDate(Me.dtpFecha.Value)
+            .Fecha = Me.dtpFecha.Value
             .Hora = Me.txtHora.Text
             ' A SelectedIndex of -1 means no item was picked, or typed text matches no item. The
             ' property then keeps the value a new clsServicio starts with.
@@ -414,40 +414,40 @@ Partial Public Class frmDatosServicio
             ' Extinto, Solicitante1 and Solicitante2 are dereferenced directly, so a new
             ' clsServicio must already hold clsPersona instances in them. Otherwise this raises
             ' inside cmdGuardar's Try.
-            CType(.Extinto, clsPersona).Nombres = Me.txtExtintotNombre.Text
-            CType(.Extinto, clsPersona).Apellidos = Me.txtExtintoApellido.Text
+            .Extinto.Nombres = Me.txtExtintotNombre.Text
+            .Extinto.Apellidos = Me.txtExtintoApellido.Text
             If Not cmbTiposDoc.SelectedIndex = -1 Then
-                CType(.Extinto, clsPersona).TipoDoc = CInt(Me.colTiposDoc(Me.cmbTiposDoc.SelectedIndex).Codigo)
+                .Extinto.TipoDoc = CInt(Me.colTiposDoc(Me.cmbTiposDoc.SelectedIndex).Codigo)
             End If
-            CType(.Extinto, clsPersona).NumeroDoc = Me.txtNumeroDoc.Text
-            CType(.Extinto, clsPersona).Domicilio = Me.txtDomicilio.Text
+            .Extinto.NumeroDoc = Me.txtNumeroDoc.Text
+            .Extinto.Domicilio = Me.txtDomicilio.Text
 
-            CType(.Solicitante1, clsPersona).Nombres = Me.txtNombreSolicitante1.Text
-            CType(.Solicitante1, clsPersona).Apellidos = Me.txtApellidoSolicitante1.Text
+            .Solicitante1.Nombres = Me.txtNombreSolicitante1.Text
+            .Solicitante1.Apellidos = Me.txtApellidoSolicitante1.Text
             If Not cmbTipoDoc_1.SelectedIndex = -1 Then
-                CType(.Solicitante1, clsPersona).TipoDoc = CInt(Me.colTiposDoc(Me.cmbTipoDoc_1.SelectedIndex).Codigo)
+                .Solicitante1.TipoDoc = CInt(Me.colTiposDoc(Me.cmbTipoDoc_1.SelectedIndex).Codigo)
             End If
-            CType(.Solicitante1, clsPersona).NumeroDoc = Me.txtNumeroDoc_1.Text
-            CType(.Solicitante1, clsPersona).Domicilio = Me.txtDomicilioSolicitante1.Text
-            CType(.Solicitante1, clsPersona).TelefonoFijo = Me.txtTelFijoSolicitante1.Text
+            .Solicitante1.NumeroDoc = Me.txtNumeroDoc_1.Text
+            .Solicitante1.Domicilio = Me.txtDomicilioSolicitante1.Text
+            .Solicitante1.TelefonoFijo = Me.txtTelFijoSolicitante1.Text
             If Not Me.cmbParentescoSolicitante1.SelectedIndex = -1 Then
                 .Parentesco1 = CInt(Me.colParentescos(Me.cmbParentescoSolicitante1.SelectedIndex).Codigo)
             End If
 
-            CType(.Solicitante2, clsPersona).Nombres = Me.txtNombreSolicitante2.Text
-            CType(.Solicitante2, clsPersona).Apellidos = Me.txtApellidoSolicitante2.Text
+            .Solicitante2.Nombres = Me.txtNombreSolicitante2.Text
+            .Solicitante2.Apellidos = Me.txtApellidoSolicitante2.Text
             If Not cmbTipoDoc_2.SelectedIndex = -1 Then
-                CType(.Solicitante2, clsPersona).TipoDoc = CInt(Me.colTiposDoc(Me.cmbTipoDoc_2.SelectedIndex).Codigo)
+                .Solicitante2.TipoDoc = CInt(Me.colTiposDoc(Me.cmbTipoDoc_2.SelectedIndex).Codigo)
             End If
-            CType(.Solicitante2, clsPersona).NumeroDoc = Me.txtNumeroDoc_2.Text
-            CType(.Solicitante2, clsPersona).Domicilio = Me.txtDomicilioSolicitante2.Text
-            CType(.Solicitante2, clsPersona).TelefonoFijo = Me.txtTelFijoSolicitante2.Text
+            .Solicitante2.NumeroDoc = Me.txtNumeroDoc_2.Text
+            .Solicitante2.Domicilio = Me.txtDomicilioSolicitante2.Text
+            .Solicitante2.TelefonoFijo = Me.txtTelFijoSolicitante2.Text
             If Not Me.cmbParentescoSolicitante2.SelectedIndex = -1 Then
                 .Parentesco2 = CInt(Me.colParentescos(Me.cmbParentescoSolicitante2.SelectedIndex).Codigo)
             End If
 
             .Localidad = Me.txtLocalidad.Text
-            .Nacimiento = CDate(Me.dtpFechaNacimiento.Value)
+            .Nacimiento = Me.dtpFechaNacimiento.Value
             .EstadoCivil = Me.cmbEstadoCivil.Text
             .Conyuge = Me.txtConyuge.Text
             .Padre = Me.txtPadre.Text
@@ -468,7 +468,7 @@ Partial Public Class frmDatosServicio
             End If
             .Velatorio = Me.txtDomicilioVelatorio.Text
             .Sala = Me.txtSala.Text
-            .FechaSepelio = CDate(Me.dtpFechaSepelio.Value)
+            .FechaSepelio = Me.dtpFechaSepelio.Value
             .HoraSepelio = Me.txtHoraSepelio.Text
             .OrdenRetiro = Me.txtOrdenRetiro.Text
             If Not cmbCementerio.SelectedIndex = -1 Then
