@@ -140,16 +140,16 @@ Partial Public Class frmDatosServicio
     End Sub
 
     ''' <summary>
-    ''' Shows "Tierra" when this option changes.
+    ''' Shows "Tierra" on lblMetalicaTierra.
     ''' </summary>
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MostrarTierra(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.lblMetalicaTierra.Text = "Tierra"
     End Sub
 
     ''' <summary>
-    ''' Shows "Con Metalica" when this option changes.
+    ''' Shows "Con Metalica" on lblMetalicaTierra.
     ''' </summary>
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MostrarConMetalica(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.lblMetalicaTierra.Text = "Con Metalica"
     End Sub
 
@@ -158,9 +158,9 @@ Partial Public Class frmDatosServicio
     ''' </summary>
     Private Sub lblMetalicaTierra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMetalicaTierra.Click
         If Me.lblMetalicaTierra.Text = "Con Metalica" Then
-            RadioButton3_CheckedChanged(sender, e)
+            MostrarTierra(sender, e)
         Else
-            RadioButton4_CheckedChanged(sender, e)
+            MostrarConMetalica(sender, e)
         End If
     End Sub
 

@@ -1,6 +1,6 @@
 Public Class frmTrasladodatos
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdaceptar.Click
+    Private Sub cmdaceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdaceptar.Click
 
     End Sub
 

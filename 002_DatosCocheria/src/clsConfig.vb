@@ -137,12 +137,12 @@ Public Class clsConfig
 
     Private Function MapearConfig(ByVal pDataRow As DataRow) As clsConfig
 
-        Dim oTipoPer As New clsConfig
-        oTipoPer.Nombre = oBase.SacarNulo(pDataRow("nombre"))
-        oTipoPer.Valor = oBase.SacarNulo(pDataRow("valor"))
-        oTipoPer.Categoria = oBase.SacarNulo(pDataRow("categoria"))
+        Dim objConfig As New clsConfig
+        objConfig.Nombre = oBase.SacarNulo(pDataRow("nombre"))
+        objConfig.Valor = oBase.SacarNulo(pDataRow("valor"))
+        objConfig.Categoria = oBase.SacarNulo(pDataRow("categoria"))
 
-        Return oTipoPer
+        Return objConfig
 
     End Function
 
