@@ -77,7 +77,7 @@ Partial Public Class clsComprobante
     ''' CorreccionX = 0.2 gives (11.3 + 0.2) * 72 / 2.54 = 326 pt. Callers pass 0 for the second
     ''' argument, which converts to False and selects the Y correction.
     ''' </summary>
-    Public Function Mili(ByVal cm As Single, Optional ByVal x As Boolean = True) As Single
+    Public Function CmAPuntos(ByVal cm As Single, Optional ByVal x As Boolean = True) As Single
         If x Then
             Return ((cm + CorreccionX) * 72 / 2.54)
         Else
@@ -690,80 +690,80 @@ Partial Public Class clsComprobante
 
         Dim posInscriptoExentoY As Single = 8.3
         With grafico
-            .DrawString(Fecha.Day, fuente, pincel, Mili(11.3), Mili(FechaY, 0)) 'Día
-            .DrawString(Fecha.Month, fuente, pincel, Mili(12.4), Mili(FechaY, 0)) 'Mes
+            .DrawString(Fecha.Day, fuente, pincel, CmAPuntos(11.3), CmAPuntos(FechaY, 0)) 'Día
+            .DrawString(Fecha.Month, fuente, pincel, CmAPuntos(12.4), CmAPuntos(FechaY, 0)) 'Mes
             ' Prints only the last two digits of a four-digit year.
-            .DrawString(Mid(Fecha.Year, 3), fuente, pincel, Mili(13.5), Mili(FechaY, 0)) 'Año
-            .DrawString(Senior, fuente, pincel, Mili(3), Mili(6.6, 0)) 'Senior
-            .DrawString(Domicilio, fontDetalle, pincel, Mili(3.7), Mili(7.4, 0)) 'Domicilio
-            .DrawString(Localidad, fontDetalle, pincel, Mili(13.3), Mili(7.4, 0)) 'Localidad
+            .DrawString(Mid(Fecha.Year, 3), fuente, pincel, CmAPuntos(13.5), CmAPuntos(FechaY, 0)) 'Año
+            .DrawString(Senior, fuente, pincel, CmAPuntos(3), CmAPuntos(6.6, 0)) 'Senior
+            .DrawString(Domicilio, fontDetalle, pincel, CmAPuntos(3.7), CmAPuntos(7.4, 0)) 'Domicilio
+            .DrawString(Localidad, fontDetalle, pincel, CmAPuntos(13.3), CmAPuntos(7.4, 0)) 'Localidad
             ' Series A marks only the Responsable Inscripto box. Other series mark the Exento,
             ' Consumidor Final, Monotributo and No Responsable boxes on one shared line.
             If EsTipo_A Then
-                .DrawString(IIf(ResponsableInscripto, "X", ""), fuente, pincel, Mili(6), Mili(8.4, 0))
+                .DrawString(IIf(ResponsableInscripto, "X", ""), fuente, pincel, CmAPuntos(6), CmAPuntos(8.4, 0))
             Else
-                .DrawString(IIf(Exento, "X", ""), fuente, pincel, Mili(4.2), Mili(posInscriptoExentoY, 0))
-                .DrawString(IIf(Monotributo, "X", ""), fuente, pincel, Mili(9.2), Mili(posInscriptoExentoY, 0))
-                .DrawString(IIf(NoResponsable, "X", ""), fuente, pincel, Mili(11.4), Mili(posInscriptoExentoY, 0))
-                .DrawString(IIf(ConsumidorFinal, "X", ""), fuente, pincel, Mili(6.6), Mili(posInscriptoExentoY, 0))
+                .DrawString(IIf(Exento, "X", ""), fuente, pincel, CmAPuntos(4.2), CmAPuntos(posInscriptoExentoY, 0))
+                .DrawString(IIf(Monotributo, "X", ""), fuente, pincel, CmAPuntos(9.2), CmAPuntos(posInscriptoExentoY, 0))
+                .DrawString(IIf(NoResponsable, "X", ""), fuente, pincel, CmAPuntos(11.4), CmAPuntos(posInscriptoExentoY, 0))
+                .DrawString(IIf(ConsumidorFinal, "X", ""), fuente, pincel, CmAPuntos(6.6), CmAPuntos(posInscriptoExentoY, 0))
             End If
             ' CUIT uses the Y of that shared line for every series.
-            .DrawString(Cuit, fuente, pincel, Mili(14), Mili(posInscriptoExentoY, 0))
-            .DrawString(RemitoNro, fuente, pincel, Mili(14.5), Mili(9.3, 0)) 'Remito
+            .DrawString(Cuit, fuente, pincel, CmAPuntos(14), CmAPuntos(posInscriptoExentoY, 0))
+            .DrawString(RemitoNro, fuente, pincel, CmAPuntos(14.5), CmAPuntos(9.3, 0)) 'Remito
             ' The form's Contado and Cta. Cte. boxes sit at different places for series A and for
             ' the others.
             If EsTipo_A Then
-                .DrawString(IIf(Contado, "X", ""), fuente, pincel, Mili(7.8), Mili(9.3, 0))
-                .DrawString(IIf(CtaCte, "X", ""), fuente, pincel, Mili(10.4), Mili(9.3, 0))
+                .DrawString(IIf(Contado, "X", ""), fuente, pincel, CmAPuntos(7.8), CmAPuntos(9.3, 0))
+                .DrawString(IIf(CtaCte, "X", ""), fuente, pincel, CmAPuntos(10.4), CmAPuntos(9.3, 0))
             Else
-                .DrawString(IIf(Contado, "X", ""), fuente, pincel, Mili(8.3), Mili(9.2, 0))
-                .DrawString(IIf(CtaCte, "X", ""), fuente, pincel, Mili(11.5), Mili(9.2, 0))
+                .DrawString(IIf(Contado, "X", ""), fuente, pincel, CmAPuntos(8.3), CmAPuntos(9.2, 0))
+                .DrawString(IIf(CtaCte, "X", ""), fuente, pincel, CmAPuntos(11.5), CmAPuntos(9.2, 0))
 
 
             End If
 
 
             ' DETALLE
-            .DrawString(Detalle1, fuente, pincel, Mili(detalleX), Mili(11.0, 0))
+            .DrawString(Detalle1, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(11.0, 0))
             ' Detail and amount rows are 1 cm apart, from 11 to 23 cm. That gives exactly 13
             ' lines, matching Detalle1 to Detalle13 and Importe1 to Importe13.
-            .DrawString(Detalle2, fuente, pincel, Mili(detalleX), Mili(12, 0))
-            .DrawString(Detalle3, fuente, pincel, Mili(detalleX), Mili(13, 0))
-            .DrawString(Detalle4, fuente, pincel, Mili(detalleX), Mili(14, 0))
-            .DrawString(Detalle5, fuente, pincel, Mili(detalleX), Mili(15, 0))
-            .DrawString(Detalle6, fuente, pincel, Mili(detalleX), Mili(16, 0))
-            .DrawString(Detalle7, fuente, pincel, Mili(detalleX), Mili(17, 0))
-            .DrawString(Detalle8, fuente, pincel, Mili(detalleX), Mili(18, 0))
-            .DrawString(Detalle9, fuente, pincel, Mili(detalleX), Mili(19, 0))
-            .DrawString(Detalle10, fuente, pincel, Mili(detalleX), Mili(20, 0))
-            .DrawString(Detalle11, fuente, pincel, Mili(detalleX), Mili(21, 0))
-            .DrawString(Detalle12, fuente, pincel, Mili(detalleX), Mili(22, 0))
-            .DrawString(Detalle13, fuente, pincel, Mili(detalleX), Mili(23, 0))
+            .DrawString(Detalle2, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(12, 0))
+            .DrawString(Detalle3, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(13, 0))
+            .DrawString(Detalle4, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(14, 0))
+            .DrawString(Detalle5, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(15, 0))
+            .DrawString(Detalle6, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(16, 0))
+            .DrawString(Detalle7, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(17, 0))
+            .DrawString(Detalle8, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(18, 0))
+            .DrawString(Detalle9, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(19, 0))
+            .DrawString(Detalle10, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(20, 0))
+            .DrawString(Detalle11, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(21, 0))
+            .DrawString(Detalle12, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(22, 0))
+            .DrawString(Detalle13, fuente, pincel, CmAPuntos(detalleX), CmAPuntos(23, 0))
             ' IMPORTES
-            .DrawString(Importe1, fuente, pincel, Mili(importeX), Mili(11, 0))
-            .DrawString(Importe2, fuente, pincel, Mili(importeX), Mili(12, 0))
-            .DrawString(Importe3, fuente, pincel, Mili(importeX), Mili(13, 0))
-            .DrawString(Importe4, fuente, pincel, Mili(importeX), Mili(14, 0))
-            .DrawString(Importe5, fuente, pincel, Mili(importeX), Mili(15, 0))
-            .DrawString(Importe6, fuente, pincel, Mili(importeX), Mili(16, 0))
-            .DrawString(Importe7, fuente, pincel, Mili(importeX), Mili(17, 0))
-            .DrawString(Importe8, fuente, pincel, Mili(importeX), Mili(18, 0))
-            .DrawString(Importe9, fuente, pincel, Mili(importeX), Mili(19, 0))
-            .DrawString(Importe10, fuente, pincel, Mili(importeX), Mili(20, 0))
-            .DrawString(Importe11, fuente, pincel, Mili(importeX), Mili(21, 0))
-            .DrawString(Importe12, fuente, pincel, Mili(importeX), Mili(22, 0))
-            .DrawString(Importe13, fuente, pincel, Mili(importeX), Mili(23, 0))
+            .DrawString(Importe1, fuente, pincel, CmAPuntos(importeX), CmAPuntos(11, 0))
+            .DrawString(Importe2, fuente, pincel, CmAPuntos(importeX), CmAPuntos(12, 0))
+            .DrawString(Importe3, fuente, pincel, CmAPuntos(importeX), CmAPuntos(13, 0))
+            .DrawString(Importe4, fuente, pincel, CmAPuntos(importeX), CmAPuntos(14, 0))
+            .DrawString(Importe5, fuente, pincel, CmAPuntos(importeX), CmAPuntos(15, 0))
+            .DrawString(Importe6, fuente, pincel, CmAPuntos(importeX), CmAPuntos(16, 0))
+            .DrawString(Importe7, fuente, pincel, CmAPuntos(importeX), CmAPuntos(17, 0))
+            .DrawString(Importe8, fuente, pincel, CmAPuntos(importeX), CmAPuntos(18, 0))
+            .DrawString(Importe9, fuente, pincel, CmAPuntos(importeX), CmAPuntos(19, 0))
+            .DrawString(Importe10, fuente, pincel, CmAPuntos(importeX), CmAPuntos(20, 0))
+            .DrawString(Importe11, fuente, pincel, CmAPuntos(importeX), CmAPuntos(21, 0))
+            .DrawString(Importe12, fuente, pincel, CmAPuntos(importeX), CmAPuntos(22, 0))
+            .DrawString(Importe13, fuente, pincel, CmAPuntos(importeX), CmAPuntos(23, 0))
             ' Subtotal, tax and VAT rate print only on series A. Every series prints the total.
             If EsTipo_A Then
-                .DrawString(Subtotal, fuente, pincel, Mili(1.8), Mili(TotalY, 0))
-                .DrawString(Impuestos, fuente, pincel, Mili(5.2), Mili(TotalY, 0))
-                .DrawString(PorcentajeIVA, fuente, pincel, Mili(13.1), Mili(TotalY, 0))
+                .DrawString(Subtotal, fuente, pincel, CmAPuntos(1.8), CmAPuntos(TotalY, 0))
+                .DrawString(Impuestos, fuente, pincel, CmAPuntos(5.2), CmAPuntos(TotalY, 0))
+                .DrawString(PorcentajeIVA, fuente, pincel, CmAPuntos(13.1), CmAPuntos(TotalY, 0))
             End If
 
 
             ' Total is the only numeric amount and is printed with two decimals, so 1234.5 prints
             ' as 1,234.50 or 1.234,50 depending on the culture.
-            .DrawString(FormatNumber(Total, 2), fuente, pincel, Mili(16.5), Mili(TotalY, 0))
+            .DrawString(FormatNumber(Total, 2), fuente, pincel, CmAPuntos(16.5), CmAPuntos(TotalY, 0))
             ' The invoice always fits on one page. More than 13 lines cannot be printed.
             ePrint.HasMorePages = False
         End With

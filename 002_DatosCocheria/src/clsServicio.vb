@@ -1147,11 +1147,11 @@ Public Class clsServicio
     ''' Converts centimetres to points (1/72 inch) for pages drawn with PageUnit = Point. For
     ''' example, 2.54 gives 72.
     ''' </summary>
-    Function Mili(ByVal cm As Single, Optional ByVal x As Boolean = True) As Single
+    Function CmAPuntos(ByVal cm As Single, Optional ByVal x As Boolean = True) As Single
         If x = True Then
-            Mili = cm * 72 / 2.54
+            CmAPuntos = cm * 72 / 2.54
         Else
-            Mili = cm * 72 / 2.54
+            CmAPuntos = cm * 72 / 2.54
         End If
     End Function
 
@@ -1200,7 +1200,7 @@ Public Class clsServicio
         Dim bFont9_5 As Font
         Dim strTexto As String
         Dim brush1 As Brush = Brushes.Black
-        Dim pen1 As Pen = New Pen(Color.Black, Mili(0.02))
+        Dim pen1 As Pen = New Pen(Color.Black, CmAPuntos(0.02))
 
         Dim fY1 As Single
         Dim fX1 As Single
@@ -1234,7 +1234,7 @@ Public Class clsServicio
         'Cargo la imagen desde un archivo
         picLogo.Image = System.Drawing.Image.FromFile("c:\logo2.jpg")
 
-        ' All coordinates from here on are points. Values built with Mili are given in
+        ' All coordinates from here on are points. Values built with CmAPuntos are given in
         ' centimetres and converted to points.
         ePrint.Graphics.PageUnit = GraphicsUnit.Point
 
@@ -1280,105 +1280,105 @@ Public Class clsServicio
         With ePrint.Graphics
 
             ' The logo goes 3.7 cm across and 0.6 cm down.
-            .DrawImage(picLogo.Image, New Point(Mili(3.7), Mili(0.6)))
+            .DrawImage(picLogo.Image, New Point(CmAPuntos(3.7), CmAPuntos(0.6)))
             'Cabezal
             '***********************************************************
-            .DrawLine(pen1, Mili(1.4, True), Mili(2.5, True), Mili(9.1, True), Mili(2.5, True))
-            .DrawString(strCarruajes, bFont10, brush1, Mili(1.7, True), Mili(2.7, False))
-            .DrawLine(pen1, Mili(1.4, True), Mili(3.2, True), Mili(9.1, True), Mili(3.2, True))
-            .DrawString(strArgumental, bFont7, brush1, Mili(1.5, True), Mili(3.6, False))
-            .DrawString(strTanato, bFont7, brush1, Mili(1.5, True), Mili(4.0, False))
-            .DrawString(strDireccionRBIO, bFont7, brush1, Mili(1.5, True), Mili(4.4, False))
-            .DrawString(strDireccionGB, bFont7, brush1, Mili(1.5, True), Mili(4.7, False))
-            .DrawString(strDireccionBRDA, bFont7, brush1, Mili(1.5, True), Mili(5.0, False))
-            .DrawString(strWeb, bFont6, brush1, Mili(1.5, True), Mili(5.4, False))
+            .DrawLine(pen1, CmAPuntos(1.4, True), CmAPuntos(2.5, True), CmAPuntos(9.1, True), CmAPuntos(2.5, True))
+            .DrawString(strCarruajes, bFont10, brush1, CmAPuntos(1.7, True), CmAPuntos(2.7, False))
+            .DrawLine(pen1, CmAPuntos(1.4, True), CmAPuntos(3.2, True), CmAPuntos(9.1, True), CmAPuntos(3.2, True))
+            .DrawString(strArgumental, bFont7, brush1, CmAPuntos(1.5, True), CmAPuntos(3.6, False))
+            .DrawString(strTanato, bFont7, brush1, CmAPuntos(1.5, True), CmAPuntos(4.0, False))
+            .DrawString(strDireccionRBIO, bFont7, brush1, CmAPuntos(1.5, True), CmAPuntos(4.4, False))
+            .DrawString(strDireccionGB, bFont7, brush1, CmAPuntos(1.5, True), CmAPuntos(4.7, False))
+            .DrawString(strDireccionBRDA, bFont7, brush1, CmAPuntos(1.5, True), CmAPuntos(5.0, False))
+            .DrawString(strWeb, bFont6, brush1, CmAPuntos(1.5, True), CmAPuntos(5.4, False))
 
             ' *************************************************************
             'Caja Capa
-            .DrawString("Fecha:", bFont10, brush1, Mili(13.5, True), Mili(3.0, False))
-            .DrawString(Format(Me.Fecha, "dd/MM/yyyy"), bFont10, brush1, Mili(14.6, True), Mili(3.0, False))
-            .DrawLine(pen1, Mili(14.6, True), Mili(3.4, True), Mili(16.8, True), Mili(3.4, True))
-            .DrawString("Hora:", bFont10, brush1, Mili(16.8, True), Mili(3.0, False))
-            .DrawString(Me.Hora, bFont10, brush1, Mili(17.7, True), Mili(3.0, False))
-            .DrawLine(pen1, Mili(17.7, True), Mili(3.4, True), Mili(20, True), Mili(3.4, True))
-            .DrawString("Servicio:", bFont9, brush1, Mili(13.5, True), Mili(3.4, False))
-            .DrawString(Me.NumeroPresupuesto, bFont10, brush1, Mili(14.8, True), Mili(3.4, False))
-            .DrawLine(pen1, Mili(14.8, True), Mili(3.8, True), Mili(20, True), Mili(3.8, True))
-            .DrawString("Tomado por:", bFont9, brush1, Mili(13.5, True), Mili(3.8, False))
-            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, Mili(15.4, True), Mili(3.8, False))
-            .DrawLine(pen1, Mili(15.4, True), Mili(4.2, True), Mili(20, True), Mili(4.2, True))
+            .DrawString("Fecha:", bFont10, brush1, CmAPuntos(13.5, True), CmAPuntos(3.0, False))
+            .DrawString(Format(Me.Fecha, "dd/MM/yyyy"), bFont10, brush1, CmAPuntos(14.6, True), CmAPuntos(3.0, False))
+            .DrawLine(pen1, CmAPuntos(14.6, True), CmAPuntos(3.4, True), CmAPuntos(16.8, True), CmAPuntos(3.4, True))
+            .DrawString("Hora:", bFont10, brush1, CmAPuntos(16.8, True), CmAPuntos(3.0, False))
+            .DrawString(Me.Hora, bFont10, brush1, CmAPuntos(17.7, True), CmAPuntos(3.0, False))
+            .DrawLine(pen1, CmAPuntos(17.7, True), CmAPuntos(3.4, True), CmAPuntos(20, True), CmAPuntos(3.4, True))
+            .DrawString("Servicio:", bFont9, brush1, CmAPuntos(13.5, True), CmAPuntos(3.4, False))
+            .DrawString(Me.NumeroPresupuesto, bFont10, brush1, CmAPuntos(14.8, True), CmAPuntos(3.4, False))
+            .DrawLine(pen1, CmAPuntos(14.8, True), CmAPuntos(3.8, True), CmAPuntos(20, True), CmAPuntos(3.8, True))
+            .DrawString("Tomado por:", bFont9, brush1, CmAPuntos(13.5, True), CmAPuntos(3.8, False))
+            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, CmAPuntos(15.4, True), CmAPuntos(3.8, False))
+            .DrawLine(pen1, CmAPuntos(15.4, True), CmAPuntos(4.2, True), CmAPuntos(20, True), CmAPuntos(4.2, True))
 
             'EXTINTO
             '------------------------------------------------------------------
-            .DrawLine(pen1, Mili(fX1, True), Mili(6, True), Mili(20, True), Mili(6, True))
+            .DrawLine(pen1, CmAPuntos(fX1, True), CmAPuntos(6, True), CmAPuntos(20, True), CmAPuntos(6, True))
             ' oDifY2 is the current row's text top in centimetres, and fY1 is its underline, 0.4
             ' cm lower. For example, the first row sits at 6.4 cm with its line at 6.8 cm, and
             ' each later row moves down 0.7 cm.
             fY1 = oDifY2 + oDifY1
-            .DrawString("EXTINTO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Extinto.Apellidos & ", " & Extinto.Nombres, bFont10, brush1, Mili(fXcuadro, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(fXcuadro, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("EXTINTO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Extinto.Apellidos & ", " & Extinto.Nombres, bFont10, brush1, CmAPuntos(fXcuadro, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(fXcuadro, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             'T/Nº DOCUMENTO
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("T/Nº DOCUMENTO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(3.5, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString(oiTipoDoc.Descricpcion, bFont10, brush1, Mili(3.6, True), Mili(oDifY2, False))
+            .DrawString("T/Nº DOCUMENTO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(3.5, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString(oiTipoDoc.Descricpcion, bFont10, brush1, CmAPuntos(3.6, True), CmAPuntos(oDifY2, False))
 
 
-            .DrawString("NACIMIENTO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12.6, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("NACIMIENTO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12.6, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
             ' This Date uses the default string conversion, so its format follows the system
             ' culture, while Fecha and FechaSepelio use dd/MM/yyyy.
-            .DrawString(Nacimiento, bFont10, brush1, Mili(12.6, True), Mili(oDifY2, False))
+            .DrawString(Nacimiento, bFont10, brush1, CmAPuntos(12.6, True), CmAPuntos(oDifY2, False))
 
             'DOMICILIO
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("DOMICILIO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Extinto.Domicilio, bFont10, brush1, Mili(2.6, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.6, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString("LOCALIDAD:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(Localidad, bFont10, brush1, Mili(12.3, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12.3, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("DOMICILIO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Extinto.Domicilio, bFont10, brush1, CmAPuntos(2.6, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.6, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("LOCALIDAD:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(Localidad, bFont10, brush1, CmAPuntos(12.3, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12.3, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             'CONYUGE
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("CONYUGE:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Conyuge, bFont10, brush1, Mili(2.6, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.5, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1, True))
-            .DrawString("ESTADO CIVIL:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(EstadoCivil, bFont10, brush1, Mili(12.7, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12.6, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("CONYUGE:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Conyuge, bFont10, brush1, CmAPuntos(2.6, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.5, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1, True))
+            .DrawString("ESTADO CIVIL:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(EstadoCivil, bFont10, brush1, CmAPuntos(12.7, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12.6, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             'PADRE/MADRE
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("PADRE:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Padre, bFont10, brush1, Mili(2.1, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.0, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1, True))
-            .DrawString("MADRE:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(Madre, bFont10, brush1, Mili(11.7, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(11.6, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("PADRE:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Padre, bFont10, brush1, CmAPuntos(2.1, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.0, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1, True))
+            .DrawString("MADRE:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(Madre, bFont10, brush1, CmAPuntos(11.7, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(11.6, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '-NACIONALIDAD
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("NACIONALIDAD:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Nacionalidad, bFont10, brush1, Mili(3.3, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(3.2, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("NACIONALIDAD:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Nacionalidad, bFont10, brush1, CmAPuntos(3.3, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(3.2, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '-OBRA SOCIAL1- 
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("OBRA SOCIAL:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oObraSocial.RazonSocial, bFont10, brush1, Mili(3.1, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(3.0, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1, True))
-            .DrawString("OBRA SOCIAL 2:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(oObraSocial2.RazonSocial, bFont10, brush1, Mili(12.8, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12.7, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("OBRA SOCIAL:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oObraSocial.RazonSocial, bFont10, brush1, CmAPuntos(3.1, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(3.0, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1, True))
+            .DrawString("OBRA SOCIAL 2:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(oObraSocial2.RazonSocial, bFont10, brush1, CmAPuntos(12.8, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12.7, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             'CAUSA/FALLECIMIENTO
             oDifY2 = oDifY2 + oDifY3
@@ -1386,70 +1386,70 @@ Public Class clsServicio
             fY1 = oDifY2 + oDifY1
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("CAUSA:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.0, True), Mili(fY1, True), Mili(7.0, True), Mili(fY1 + 0, True))
-            .DrawString("ENFERMEDAD:", bFont8, brush1, Mili(7, True), Mili(oDifY2, False))
+            .DrawString("CAUSA:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.0, True), CmAPuntos(fY1, True), CmAPuntos(7.0, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("ENFERMEDAD:", bFont8, brush1, CmAPuntos(7, True), CmAPuntos(oDifY2, False))
 
             ' Causa "E" marks ENFERMEDAD and "M" marks MUERTE VIOLENTA. Any other value leaves
             ' both boxes empty.
             strTexto = IIf(Me.Causa = "E", "X", "")
-            .DrawString(strTexto, bFont10, brush1, Mili(11.4, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(9.0, True), Mili(fY1, True), Mili(14, True), Mili(fY1 + 0, True))
-            .DrawString("MUERTE VIOLENTA:", bFont8, brush1, Mili(14.0, True), Mili(oDifY2, False))
+            .DrawString(strTexto, bFont10, brush1, CmAPuntos(11.4, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(9.0, True), CmAPuntos(fY1, True), CmAPuntos(14, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("MUERTE VIOLENTA:", bFont8, brush1, CmAPuntos(14.0, True), CmAPuntos(oDifY2, False))
 
             strTexto = IIf(Me.Causa = "M", "X", "")
-            .DrawString(strTexto, bFont10, brush1, Mili(18.3, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(16.8, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString(strTexto, bFont10, brush1, CmAPuntos(18.3, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(16.8, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '-CUERPO RETIRADO DE:-
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("CUERPO RETIRADO DE:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(RetiradoDe, bFont10, brush1, Mili(4.4, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(4.3, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("CUERPO RETIRADO DE:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(RetiradoDe, bFont10, brush1, CmAPuntos(4.4, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(4.3, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '-VELATORIO-
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("VELATORIO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
+            .DrawString("VELATORIO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
             ' The wake line shows the address of the clsFuneraria looked up by CodVelatorio, not
             ' the Velatorio text field.
-            .DrawString(oVelatorio.Domicilio, bFont10, brush1, Mili(2.7, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.6, True), Mili(fY1, True), Mili(15.5, True), Mili(fY1, True))
-            .DrawString("SALA:", bFont8, brush1, Mili(fX2 + 5, True), Mili(oDifY2, False))
-            .DrawString(Sala, bFont10, brush1, Mili(16.4, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(16.3, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString(oVelatorio.Domicilio, bFont10, brush1, CmAPuntos(2.7, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.6, True), CmAPuntos(fY1, True), CmAPuntos(15.5, True), CmAPuntos(fY1, True))
+            .DrawString("SALA:", bFont8, brush1, CmAPuntos(fX2 + 5, True), CmAPuntos(oDifY2, False))
+            .DrawString(Sala, bFont10, brush1, CmAPuntos(16.4, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(16.3, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '-SEPELIO-
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("SEPELIO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Format(FechaSepelio, "dd/MM/yyyy"), bFont10, brush1, Mili(2.3, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.2, True), Mili(fY1, True), Mili(5.5, True), Mili(fY1, True))
-            .DrawString("HORA:", bFont8, brush1, Mili(fX2 - 5, True), Mili(oDifY2, False))
-            .DrawString(HoraSepelio, bFont10, brush1, Mili(6.4, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(6.3, True), Mili(fY1, True), Mili(13.5, True), Mili(fY1 + 0, True))
-            .DrawString("ORDEN DE RETIRO Nº:", bFont8, brush1, Mili(fX2 + 3, True), Mili(oDifY2, False))
-            .DrawString(OrdenRetiro, bFont10, brush1, Mili(16.7, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(16.6, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("SEPELIO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Format(FechaSepelio, "dd/MM/yyyy"), bFont10, brush1, CmAPuntos(2.3, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.2, True), CmAPuntos(fY1, True), CmAPuntos(5.5, True), CmAPuntos(fY1, True))
+            .DrawString("HORA:", bFont8, brush1, CmAPuntos(fX2 - 5, True), CmAPuntos(oDifY2, False))
+            .DrawString(HoraSepelio, bFont10, brush1, CmAPuntos(6.4, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(6.3, True), CmAPuntos(fY1, True), CmAPuntos(13.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("ORDEN DE RETIRO Nº:", bFont8, brush1, CmAPuntos(fX2 + 3, True), CmAPuntos(oDifY2, False))
+            .DrawString(OrdenRetiro, bFont10, brush1, CmAPuntos(16.7, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(16.6, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '-Cementerio-
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("CEMENTERIO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oCementerio.RazonSocial, bFont10, brush1, Mili(3.1, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(3.0, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1, True))
-            .DrawString("PANTEON:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
+            .DrawString("CEMENTERIO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oCementerio.RazonSocial, bFont10, brush1, CmAPuntos(3.1, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(3.0, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1, True))
+            .DrawString("PANTEON:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
             ' Sepultura "P" marks PANTEON and "T" marks TIERRA. "P" is the default from
             ' Initialize.
             strTexto = IIf(Me.Sepultura = "P", "X", "")
-            .DrawString(strTexto, bFont10, brush1, Mili(14.2, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12, True), Mili(fY1, True), Mili(16.5, True), Mili(fY1 + 0, True))
+            .DrawString(strTexto, bFont10, brush1, CmAPuntos(14.2, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12, True), CmAPuntos(fY1, True), CmAPuntos(16.5, True), CmAPuntos(fY1 + 0, True))
 
-            .DrawString("TIERRA:", bFont8, brush1, Mili(fX2 + 6, True), Mili(oDifY2, False))
+            .DrawString("TIERRA:", bFont8, brush1, CmAPuntos(fX2 + 6, True), CmAPuntos(oDifY2, False))
             strTexto = IIf(Me.Sepultura = "T", "X", "")
-            .DrawString(strTexto, bFont10, brush1, Mili(18.9, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(17.7, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString(strTexto, bFont10, brush1, CmAPuntos(18.9, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(17.7, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             'SOLICITANTES
             '*******************************************************
@@ -1457,91 +1457,91 @@ Public Class clsServicio
             ' Moves down twice for a blank row before the requester headers, which land at 16.2
             ' cm. The left column is Solicitante1 and the right column is Solicitante2.
             oDifY2 = oDifY2 + oDifY3
-            .DrawString("SOLICITANTE 1:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString("SOLICITANTE 2:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
+            .DrawString("SOLICITANTE 1:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString("SOLICITANTE 2:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
 
             '- NOMBRE -
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("NOMBRE:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Solicitante1.Nombres, bFont10, brush1, Mili(2.4, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.3, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString("NOMBRE:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(Solicitante2.Nombres, bFont10, brush1, Mili(11.9, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(11.8, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("NOMBRE:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante1.Nombres, bFont10, brush1, CmAPuntos(2.4, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.3, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("NOMBRE:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante2.Nombres, bFont10, brush1, CmAPuntos(11.9, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(11.8, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '- APELLIDO -
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("APELLIDO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Solicitante1.Apellidos, bFont10, brush1, Mili(2.5, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.4, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString("APELLIDO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(Solicitante2.Apellidos, bFont10, brush1, Mili(12.0, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(11.9, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("APELLIDO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante1.Apellidos, bFont10, brush1, CmAPuntos(2.5, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.4, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("APELLIDO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante2.Apellidos, bFont10, brush1, CmAPuntos(12.0, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(11.9, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '- DOMICILIO -
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("DOMICILIO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Solicitante1.Domicilio, bFont10, brush1, Mili(2.6, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.5, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString("DOMICILIO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(Solicitante2.Domicilio, bFont10, brush1, Mili(12.1, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12.0, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("DOMICILIO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante1.Domicilio, bFont10, brush1, CmAPuntos(2.6, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.5, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("DOMICILIO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante2.Domicilio, bFont10, brush1, CmAPuntos(12.1, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12.0, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '-T / Nº DOC-
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("T/Nº DOC:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oiTipoDoc2.Descricpcion, bFont10, brush1, Mili(2.4, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.3, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString("T/Nº DOC:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(oiTipoDoc3.Descricpcion, bFont10, brush1, Mili(11.9, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(11.8, True), Mili(fY1, True), Mili(20, True), Mili(fY1 + 0, True))
+            .DrawString("T/Nº DOC:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oiTipoDoc2.Descricpcion, bFont10, brush1, CmAPuntos(2.4, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.3, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("T/Nº DOC:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(oiTipoDoc3.Descricpcion, bFont10, brush1, CmAPuntos(11.9, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(11.8, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1 + 0, True))
 
             '- TELEFONO -
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("TELEFONO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Solicitante1.TelefonoFijo, bFont10, brush1, Mili(2.6, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.5, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString("TELEFONO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(Solicitante2.TelefonoFijo, bFont10, brush1, Mili(12.2, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12.1, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("TELEFONO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante1.TelefonoFijo, bFont10, brush1, CmAPuntos(2.6, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.5, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("TELEFONO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(Solicitante2.TelefonoFijo, bFont10, brush1, CmAPuntos(12.2, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12.1, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             '- PARENTESCO -
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("PARENTESCO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oPariente.Descricpcion, bFont10, brush1, Mili(3.1, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(3.0, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
-            .DrawString("PARENTESCO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(oPariente2.Descricpcion, bFont10, brush1, Mili(12.5, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(12.5, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("PARENTESCO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oPariente.Descricpcion, bFont10, brush1, CmAPuntos(3.1, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(3.0, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
+            .DrawString("PARENTESCO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(oPariente2.Descricpcion, bFont10, brush1, CmAPuntos(12.5, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(12.5, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             ' - Certificado de conformidad-
             '*******************************************************
-            .DrawString(strConformidad1, bFont9_5, brush1, Mili(fX1, True), Mili(22.0, False))
+            .DrawString(strConformidad1, bFont9_5, brush1, CmAPuntos(fX1, True), CmAPuntos(22.0, False))
             ' The certificate has fixed positions from 22.0 cm. The last requester row ends at
             ' 20.8 cm, so adding more than one row above will overlap this text.
-            .DrawString(strConformidad2, bFont9_5, brush1, Mili(fX1, True), Mili(22.5, False))
-            .DrawString(strConformidad3, bFont9_5, brush1, Mili(fX1, True), Mili(23.0, False))
+            .DrawString(strConformidad2, bFont9_5, brush1, CmAPuntos(fX1, True), CmAPuntos(22.5, False))
+            .DrawString(strConformidad3, bFont9_5, brush1, CmAPuntos(fX1, True), CmAPuntos(23.0, False))
 
-            .DrawLine(pen1, Mili(fX1, True), Mili((23.5 + oDifY1), True), Mili(10.5, True), Mili((23.5 + oDifY1 + 0), True))
-            .DrawString("que son $ ", bFont9_5, brush1, Mili(10.5, True), Mili(23.5, False))
-            .DrawLine(pen1, Mili(12.2, True), Mili((23.5 + oDifY1 + 0), True), Mili(20, True), Mili((23.5 + oDifY1), True))
+            .DrawLine(pen1, CmAPuntos(fX1, True), CmAPuntos((23.5 + oDifY1), True), CmAPuntos(10.5, True), CmAPuntos((23.5 + oDifY1 + 0), True))
+            .DrawString("que son $ ", bFont9_5, brush1, CmAPuntos(10.5, True), CmAPuntos(23.5, False))
+            .DrawLine(pen1, CmAPuntos(12.2, True), CmAPuntos((23.5 + oDifY1 + 0), True), CmAPuntos(20, True), CmAPuntos((23.5 + oDifY1), True))
 
             ' - Tres Cajas (inferior):
 
             '        -Lugar y Fecha (conformidad)-
             oDifY2 = 25.7
             '*******************************************************
-            .DrawString("Lugar y Fecha", bFont9, brush1, Mili(3, True), Mili(oDifY2, False))
+            .DrawString("Lugar y Fecha", bFont9, brush1, CmAPuntos(3, True), CmAPuntos(oDifY2, False))
             ' The signature captions sit at a fixed 25.7 cm, under a rule drawn 0.1 cm above them.
-            .DrawString("Solicitante 1", bFont9, brush1, Mili(9.8, True), Mili(oDifY2, False))
-            .DrawString("Solicitante 2", bFont9, brush1, Mili(16, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(1, True), Mili(oDifY2 - 0.1, True), Mili(20, True), Mili(oDifY2 - 0.1, True))
+            .DrawString("Solicitante 1", bFont9, brush1, CmAPuntos(9.8, True), CmAPuntos(oDifY2, False))
+            .DrawString("Solicitante 2", bFont9, brush1, CmAPuntos(16, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(1, True), CmAPuntos(oDifY2 - 0.1, True), CmAPuntos(20, True), CmAPuntos(oDifY2 - 0.1, True))
 
 
             ' Each document prints exactly one page.
@@ -1558,7 +1558,7 @@ Public Class clsServicio
         Dim bFont9_5 As Font
         Dim bFont10 As Font
         Dim brush1 As Brush = Brushes.Black
-        Dim pen1 As Pen = New Pen(Color.Black, Mili(0.02))
+        Dim pen1 As Pen = New Pen(Color.Black, CmAPuntos(0.02))
 
         Dim fY1 As Single
         Dim fX1 As Single
@@ -1589,7 +1589,7 @@ Public Class clsServicio
 
         brush1 = Brushes.Black
         pen1.Dispose()
-        pen1 = New Pen(Color.Black, Mili(0.02))
+        pen1 = New Pen(Color.Black, CmAPuntos(0.02))
         oDifY1 = 0.4
 
         fX1 = 1.0
@@ -1608,94 +1608,94 @@ Public Class clsServicio
         With ePrint.Graphics
             '- Título DOCUMENTACION RECIBIDA
             '-------------------------------------------------------------
-            .DrawString("DOCUMENTACION RECIBIDA", bFont10, brush1, Mili(8, True), Mili(2.2, False))
-            .DrawLine(pen1, Mili(8, True), Mili(2.2 + oDifY1, True), Mili(13, True), Mili(2.2 + oDifY1, True))
+            .DrawString("DOCUMENTACION RECIBIDA", bFont10, brush1, CmAPuntos(8, True), CmAPuntos(2.2, False))
+            .DrawLine(pen1, CmAPuntos(8, True), CmAPuntos(2.2 + oDifY1, True), CmAPuntos(13, True), CmAPuntos(2.2 + oDifY1, True))
 
-            .DrawString("DOC. DEL FALLECIDO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString("SI", bFont8, brush1, Mili(fXi, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXj, True), Mili(oDifY2, False))
+            .DrawString("DOC. DEL FALLECIDO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXi, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXj, True), CmAPuntos(oDifY2, False))
 
             ' Every flag marks either SI or NO. A False value, including the default, always
             ' prints NO.
             If Me.DocumentoFallecido = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXi + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXi + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXj + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXj + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
-            .DrawString("LIBRETA DE CASAMIENTO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString("SI", bFont8, brush1, Mili(fXk, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXl, True), Mili(oDifY2, False))
+            .DrawString("LIBRETA DE CASAMIENTO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXk, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXl, True), CmAPuntos(oDifY2, False))
             If Me.LibretaCasamiento = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXk + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXk + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXl + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXl + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
             '***********************************************************************************
             oDifY2 = oDifY2 + oDifY3
-            .DrawString("TITULO NICHO/PARCELA:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString("RECIBO DE SOCIO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString("SI", bFont8, brush1, Mili(fXi, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXj, True), Mili(oDifY2, False))
+            .DrawString("TITULO NICHO/PARCELA:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString("RECIBO DE SOCIO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXi, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXj, True), CmAPuntos(oDifY2, False))
 
-            .DrawString("SI", bFont8, brush1, Mili(fXk, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXl, True), Mili(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXk, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXl, True), CmAPuntos(oDifY2, False))
 
             If Me.TituloNichoParcela = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXi + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXi + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXj + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXj + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
             If Me.ReciboSocio = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXk + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXk + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXl + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXl + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
             '***********************************************************************************
             oDifY2 = oDifY2 + oDifY3
-            .DrawString("RECIBO DE SUELDO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString("CARNET OBRA SOCIAL:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString("SI", bFont8, brush1, Mili(fXi, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXj, True), Mili(oDifY2, False))
+            .DrawString("RECIBO DE SUELDO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString("CARNET OBRA SOCIAL:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXi, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXj, True), CmAPuntos(oDifY2, False))
 
-            .DrawString("SI", bFont8, brush1, Mili(fXk, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXl, True), Mili(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXk, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXl, True), CmAPuntos(oDifY2, False))
 
             If Me.ReciboSueldo = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXi + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXi + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXj + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXj + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
             If Me.CarnetObraSocial = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXk + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXk + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXl + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXl + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
             '***********************************************************************************
             oDifY2 = oDifY2 + oDifY3
-            .DrawString("RESPONSO:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString("AVISO DIARIO:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString("SI", bFont8, brush1, Mili(fXi, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXj, True), Mili(oDifY2, False))
+            .DrawString("RESPONSO:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString("AVISO DIARIO:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXi, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXj, True), CmAPuntos(oDifY2, False))
 
-            .DrawString("SI", bFont8, brush1, Mili(fXk, True), Mili(oDifY2, False))
-            .DrawString("NO", bFont8, brush1, Mili(fXl, True), Mili(oDifY2, False))
+            .DrawString("SI", bFont8, brush1, CmAPuntos(fXk, True), CmAPuntos(oDifY2, False))
+            .DrawString("NO", bFont8, brush1, CmAPuntos(fXl, True), CmAPuntos(oDifY2, False))
 
             If Me.Responso = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXi + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXi + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXj + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXj + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
             If Me.AvisoDiario = True Then
-                .DrawString("X", bFont10, brush1, Mili(fXk + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXk + 0.5, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("X", bFont10, brush1, Mili(fXl + 0.5, True), Mili(oDifY2, False))
+                .DrawString("X", bFont10, brush1, CmAPuntos(fXl + 0.5, True), CmAPuntos(oDifY2, False))
             End If
 
             '***********************************************************************************
@@ -1704,20 +1704,20 @@ Public Class clsServicio
             oDifY2 = oDifY2 + oDifY3
             ' Moving down twice leaves a blank row, so CORONAS lands at 6.3 cm.
             fY1 = oDifY2 + oDifY1
-            .DrawString("CORONAS:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(Me.Coronas, bFont10, brush1, Mili(2.5, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.5, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
+            .DrawString("CORONAS:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(Me.Coronas, bFont10, brush1, CmAPuntos(2.5, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.5, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
             'ATAUD
             oTipoAtaud.BuscarUno(Me.CodTipoAtaud)
-            .DrawString("ATAUD:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(oTipoAtaud.Descricpcion, bFont10, brush1, Mili(11.7, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(11.6, True), Mili(fY1, True), Mili(fXl, True), Mili(fY1 + 0, True))
+            .DrawString("ATAUD:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(oTipoAtaud.Descricpcion, bFont10, brush1, CmAPuntos(11.7, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(11.6, True), CmAPuntos(fY1, True), CmAPuntos(fXl, True), CmAPuntos(fY1 + 0, True))
 
             ' Only "N" prints "Con Metalica". Every other Sepultura value prints "Tierra".
             If Me.Sepultura = "N" Then
-                .DrawString("Con Metalica", bFont8, brush1, Mili(fXl + 0.01, True), Mili(oDifY2, False))
+                .DrawString("Con Metalica", bFont8, brush1, CmAPuntos(fXl + 0.01, True), CmAPuntos(oDifY2, False))
             Else
-                .DrawString("Tierra", bFont8, brush1, Mili(fXl + 0.01, True), Mili(oDifY2, False))
+                .DrawString("Tierra", bFont8, brush1, CmAPuntos(fXl + 0.01, True), CmAPuntos(oDifY2, False))
 
             End If
 
@@ -1727,9 +1727,9 @@ Public Class clsServicio
 
             oDifY2 = 10.5
             ' The personnel section starts at a fixed 10.5 cm, independent of the rows above.
-            .DrawString("PERSONAL DE ATENCION DE SERVICIO", bFont10, brush1, Mili(6.6, True), Mili(oDifY2, False))
+            .DrawString("PERSONAL DE ATENCION DE SERVICIO", bFont10, brush1, CmAPuntos(6.6, True), CmAPuntos(oDifY2, False))
             fY1 = oDifY2 + oDifY1
-            .DrawLine(pen1, Mili(6.6, True), Mili(fY1, True), Mili(13.4, True), Mili(fY1 + 0, True))
+            .DrawLine(pen1, CmAPuntos(6.6, True), CmAPuntos(fY1, True), CmAPuntos(13.4, True), CmAPuntos(fY1 + 0, True))
 
             'CARRO FURGON
             oDifY2 = 11.2
@@ -1737,49 +1737,49 @@ Public Class clsServicio
             ' One clsEmpleado is reused for every driver. Each lookup replaces the previous name,
             ' so it must come right before the DrawString that shows it.
             oEmpTomado.BuscarUno(Me.CodChoferFurgon)
-            .DrawString("FURGON:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, Mili(2.4, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.4, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString("FURGON:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, CmAPuntos(2.4, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.4, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             'CARRO FUNEBRE
             oEmpTomado.BuscarUno(Me.CodChoferFunebre)
             ' FUNEBRE and PORTA share this row, and REMIS 1 and REMIS 2 share the next one.
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
-            .DrawString("FUNEBRE:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, Mili(2.6, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.6, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1 + 0, True))
+            .DrawString("FUNEBRE:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, CmAPuntos(2.6, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.6, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1 + 0, True))
 
             'cHOFER PORTA
             oEmpTomado.BuscarUno(Me.CodChoferPorta)
             '***********************************************************************************
-            .DrawString("PORTA:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
+            .DrawString("PORTA:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
             ' PORTA uses the same row position and underline height as FUNEBRE to its left.
-            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, Mili(11.6, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(11.6, True), Mili(fY1, True), Mili(20, True), Mili(fY1, True))
+            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, CmAPuntos(11.6, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(11.6, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos(fY1, True))
 
             'CARRO REMIS1
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
             oEmpTomado.BuscarUno(Me.CodChoferRemis1)
-            .DrawString("REMIS 1:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, Mili(2.3, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.3, True), Mili(fY1, True), Mili(10.5, True), Mili(fY1, True))
+            .DrawString("REMIS 1:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, CmAPuntos(2.3, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.3, True), CmAPuntos(fY1, True), CmAPuntos(10.5, True), CmAPuntos(fY1, True))
 
             'CARRO REMIS2
             oEmpTomado.BuscarUno(Me.CodChoferRemis2)
             '***********************************************************************************
-            .DrawString("REMIS 2:", bFont8, brush1, Mili(fX2, True), Mili(oDifY2, False))
-            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, Mili(11.8, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(11.8, True), Mili(fY1, True), Mili(20, True), Mili((fY1), True))
+            .DrawString("REMIS 2:", bFont8, brush1, CmAPuntos(fX2, True), CmAPuntos(oDifY2, False))
+            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, CmAPuntos(11.8, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(11.8, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos((fY1), True))
             'CARRO REMIS3
             oDifY2 = oDifY2 + oDifY3
             fY1 = oDifY2 + oDifY1
             oEmpTomado.BuscarUno(Me.CodChoferRemis3)
             '***********************************************************************************
-            .DrawString("REMIS 3:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, Mili(2.3, True), Mili(oDifY2, False))
-            .DrawLine(pen1, Mili(2.3, True), Mili(fY1, True), Mili(20, True), Mili((fY1 + 0), True))
+            .DrawString("REMIS 3:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(oEmpTomado.NombreCompleto, bFont10, brush1, CmAPuntos(2.3, True), CmAPuntos(oDifY2, False))
+            .DrawLine(pen1, CmAPuntos(2.3, True), CmAPuntos(fY1, True), CmAPuntos(20, True), CmAPuntos((fY1 + 0), True))
 
             '-------------------------------------------------------------
             oDifY2 = oDifY2 + oDifY3
@@ -1787,8 +1787,8 @@ Public Class clsServicio
             ' Observaciones is drawn as a single string starting at 3.7 cm. The row below it ends
             ' the page.
             strObservaciones = ArmarColumna(Me.Observaciones, 85)
-            .DrawString("OBSERVACIONES:", bFont8, brush1, Mili(fX1, True), Mili(oDifY2, False))
-            .DrawString(strObservaciones, bFont10, brush1, Mili(3.7, True), Mili(oDifY2, False))
+            .DrawString("OBSERVACIONES:", bFont8, brush1, CmAPuntos(fX1, True), CmAPuntos(oDifY2, False))
+            .DrawString(strObservaciones, bFont10, brush1, CmAPuntos(3.7, True), CmAPuntos(oDifY2, False))
 
             ' Both pages end here; no further pages are requested.
             ePrint.HasMorePages = False

@@ -100,7 +100,7 @@ Public Class PruebasComprobantes
             End Using
             Assert.Equal(0.5F, oFactura.CorreccionX)
             Assert.Equal(0.0F, oFactura.CorreccionY)
-            Assert.Equal(325.98, oFactura.Mili(11.0), 2)
+            Assert.Equal(325.98, oFactura.CmAPuntos(11.0), 2)
         Finally
             oMargen.Valor = "0"
             oMargen.Guardar()

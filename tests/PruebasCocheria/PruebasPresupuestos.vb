@@ -160,7 +160,7 @@ Public Class PruebasPresupuestos
         End Using
         Dim strPdfs = EsperarPdfs(intAntes, 2)
         Assert.Equal(2, strPdfs.Length)
-        ' El extinto de la orden va en Mili(2.5): 2,5 cm del borde izquierdo.
+        ' El extinto de la orden va en CmAPuntos(2.5): 2,5 cm del borde izquierdo.
         Assert.InRange(PosicionX(strPdfs(0), "Paz, Jorge"), 2.5 * 72 / 2.54 - 3, 2.5 * 72 / 2.54 + 3)
     End Sub
 
