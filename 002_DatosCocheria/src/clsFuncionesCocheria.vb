@@ -49,7 +49,7 @@ Public Class clsFuncionesCocheria
             numeros_str = "1234567890-,."
         End If
 
-        If Keyascii <> 8 And Keyascii <> 13 Then
+        If Keyascii <> Keys.Back And Keyascii <> Keys.Return Then
             If InStr(numeros_str, Chr(Keyascii)) = 0 Then Keyascii = 0
         End If
 
