@@ -1558,7 +1558,7 @@ Public Class clsServicio
         Dim bFont9_5 As Font
         Dim bFont10 As Font
         Dim brush1 As Brush = Brushes.Black
-        Dim pen1 As Pen = New Pen(Color.Black, CmAPuntos(0.02))
+        Dim pen1 As Pen
 
         Dim fY1 As Single
         Dim fX1 As Single
@@ -1588,7 +1588,6 @@ Public Class clsServicio
         bFont10 = New Font("Arial", 10, FontStyle.Regular)
 
         brush1 = Brushes.Black
-        pen1.Dispose()
         pen1 = New Pen(Color.Black, CmAPuntos(0.02))
         oDifY1 = 0.4
 
