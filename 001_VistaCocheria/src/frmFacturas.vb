@@ -88,7 +88,6 @@ Public Class frmFacturas
             ' sent.
             If chkIncluirEliminadas.Checked = True Then Eliminada = -1 Else Eliminada = 0
 
-            If optAnuladosSis.Checked = True Then Anulada = 1
             listaFacturas = Factura.BuscarTodos("FA", Serie, FechaInicio, FechaFin, Anulada, Eliminada)
             If listaFacturas.Count > 0 Then
 
@@ -97,7 +96,7 @@ Public Class frmFacturas
                         item = lstLista.Items.Add(Format(.Fecha, "dd/MM/yyyy"))
                         ' Builds the visible voucher label. For example, Serie "A", Sucursal 3 and
                         ' Numero 125 give "FA A 0003 - 00000125".
-                        item.SubItems.Add(Format(("FA " & .Serie & " " & Format(.Sucursal, "0000") & " - " & Format(.Numero, "00000000")), ""))
+                        item.SubItems.Add("FA " & .Serie & " " & Format(.Sucursal, "0000") & " - " & Format(.Numero, "00000000"))
                         item.SubItems.Add(.Senior)
                         item.SubItems.Add(.Tipo)
                         item.SubItems.Add(.Serie)
