@@ -297,7 +297,7 @@ Partial Public Class frmDatosServicio
     ''' parallel list.
     ''' </summary>
     Private Sub SeleccionarCombo(ByVal cmbCombo As ComboBox, ByVal pCodigo As Integer, ByVal intIndice As Integer)
-        If pCodigo = 0 Or cmbCombo.Items.Count = 0 Then
+        If pCodigo = 0 Then
             cmbCombo.SelectedIndex = -1
         Else
             cmbCombo.SelectedIndex = intIndice
