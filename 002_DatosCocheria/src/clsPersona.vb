@@ -390,9 +390,8 @@ Public Class clsPersona
         Dim oPersona As clsPersona
 
         Dim strQueryAUX As String = "select * from personas where identi = '" & Identi & "' and fechaBajaLogica = '" & Format(cFechaVacia, strFormatoFechaMySql) & "'"
-        Dim strQueryPrincipal As String
 
-        ds = oBase.EjecutarQuery(strQueryAUX & strQueryPrincipal)
+        ds = oBase.EjecutarQuery(strQueryAUX)
         For Each ofilaPersona In ds.Tables(0).Rows
             oPersona = New clsPersona(mIdenti)
             oPersona = MapearPersona(ofilaPersona)

@@ -1169,7 +1169,6 @@ Public Class clsServicio
             ' Two PrintDocuments make two print jobs, each with its own PrintPage handler drawing
             ' one page.
             Dim prdocConformidad As New PrintDocument
-            Dim cfg As New clsConfig
             AddHandler prdocOrden.PrintPage, AddressOf ImprimeServicioHoja1
             AddHandler prdocConformidad.PrintPage, AddressOf ImprimeServicioHoja2
             prdocOrden.DefaultPageSettings.Landscape = False
